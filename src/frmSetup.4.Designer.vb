@@ -1,0 +1,4 @@
+Partial Class frmSetup
+    Inherits DevComponents.DotNetBar.Metro.MetroAppForm
+
+End Class
