@@ -31,7 +31,7 @@ Partial Public Class frmDetail
         SQL = SQL & " AND lr_chart = '" & Replace(_Chart, "'", "''") & "' "
         SQL = SQL & " AND lr_symd = '" & Replace(_Symd, "'", "''") & "' "
 
-        dtR = My_SELECT(modLPInspect.LocalDbConnection, SQL, modLPInspect.Setup.OCSDBNm)
+        dtR = My_SELECT(modLPInspect.LocalDbConnection, SQL, modLPInspect.Setup.OcsDatabaseName)
 
         ' With no matching rows, every control keeps its designer state.
         If dtR.Rows.Count > 0 Then
@@ -275,7 +275,7 @@ Partial Public Class frmDetail
         SQL = " SELECT * FROM LPILIST "
         SQL = SQL & " WHERE ll_chart = '" & Replace(_Chart, "'", "''") & "' "
         SQL = SQL & " AND ll_symd = '" & Replace(_Symd, "'", "''") & "' "
-        dtR = My_SELECT(modLPInspect.LocalDbConnection, SQL, modLPInspect.Setup.OCSDBNm)
+        dtR = My_SELECT(modLPInspect.LocalDbConnection, SQL, modLPInspect.Setup.OcsDatabaseName)
 
         If dtR.Rows.Count > 0 Then
             For Each dR As DataRow In dtR.Rows()
@@ -312,7 +312,7 @@ Partial Public Class frmDetail
         Dim strValue As String
         Dim ColNum As Integer
         ' A leading "R" is dropped before matching, so "R3" is treated as "3".
-        If Left(Value, 1) = "R" Then
+        If Strings.Left(Value, 1) = "R" Then
             strValue = Mid(Value, 2)
         Else
             strValue = Value

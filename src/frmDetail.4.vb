@@ -551,7 +551,7 @@ Partial Public Class frmDetail
             tSql &= " AND ll_symd = '" & .Symd & "' "
             tSql &= " AND ll_ibymd = '" & .AdmitDate & "' "
             tSql &= " AND ll_wymd = '" & .WrittenDate & "' "
-            My_EXECUTE(LocalDbConnection, tSql, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, tSql, Setup.OcsDatabaseName)
 
             Call frmLPMain3.GoodData_Insert("1", _Chart, _Symd)
             frmLPMain3.chkAnaly.Checked = True
@@ -631,7 +631,7 @@ Partial Public Class frmDetail
             tSql &= " ldl_updatedate = DATE_FORMAT(now(),'%Y%m%d%H%i%s') "
             tSql &= " WHERE ldl_auto = " & _ocsKey & " "
 
-            My_EXECUTE(LocalDbConnection, tSql, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, tSql, Setup.OcsDatabaseName)
             btnC_Click(sender, e)
         End With
 

@@ -1,6 +1,6 @@
-Imports pelnodexClickCryptCSharp
+Imports cspClickCryptCSharp
 Imports MySql.Data.MySqlClient
-Imports pelnodexModComSpread.modSpread
+Imports cspModComSpread.modComSpread
 Imports jalveNex.modLPInspect
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType

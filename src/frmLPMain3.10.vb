@@ -13,7 +13,7 @@ Partial Public Class frmLPMain3
         ' doubled so the value stays inside its literal.
         strSql &= " WHERE lg_symd = '" & Replace(Replace(Ymd, "\", "\\"), "'", "''") & "' "
         strSql &= " AND lg_chart = '" & Replace(Replace(Chart, "\", "\\"), "'", "''") & "' "
-        Dim dt As DataTable = modCommon.My_SELECT(modLPInspect.LocalDbConnection, strSql, modLPInspect.Setup.OCSDBNm)
+        Dim dt As DataTable = modCommon.My_SELECT(modLPInspect.LocalDbConnection, strSql, modLPInspect.Setup.OcsDatabaseName)
 
         ' With no matching row, every button keeps its current colour. Only the first row is read
         ' if several match.

@@ -42,7 +42,7 @@ Partial Public Class frmLPMain3
         ' Only rows flagged '0' in lb_visible are used.
         SQL &= " AND lb_visible = '0' "
         SQL &= " ORDER BY lb_index, lb_index2 "
-        dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count > 0 Then
             With sprList2.ActiveSheet
@@ -167,7 +167,7 @@ Partial Public Class frmLPMain3
         SQL &= " AND lb_index2 = '" & Format(Ix2, "00") & "' "
         SQL &= " AND lb_visible = '0' "
         SQL &= " ORDER BY lb_index, lb_index2 "
-        dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count > 0 Then
             For Each r As DataRow In dt.Rows
@@ -255,7 +255,7 @@ Partial Public Class frmLPMain3
         ' DISTINCT yields each category/entry pair once.
         SQL = " SELECT DISTINCT lr_index, lr_index2 FROM LPIRESULT "
         SQL &= " ORDER BY lr_index, lr_index2 "
-        dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count > 0 Then
             For Each r As DataRow In dt.Rows

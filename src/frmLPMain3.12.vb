@@ -60,7 +60,7 @@ Partial Public Class frmLPMain3
                 dbComm = dbComm & " WHERE ll_chart = '" & MySqlHelper.EscapeString(_ocsChart) & "' "
                 dbComm = dbComm & " AND ll_symd = '" & MySqlHelper.EscapeString(_ocsSymd) & "' "
                 dbComm = dbComm & " AND ll_ibymd = '" & MySqlHelper.EscapeString(OcsAdmitDate) & "' "
-                My_EXECUTE(LocalDbConnection, dbComm, Setup.OCSDBNm)
+                My_EXECUTE(LocalDbConnection, dbComm, Setup.OcsDatabaseName)
             End If
             ' The form closes once the list is empty, whether or not the status update ran.
             Me.Dispose()
@@ -117,7 +117,7 @@ Partial Public Class frmLPMain3
                     SQL = GoodData_Year_sub_den(ii, tYear & Format(Val(iMon), "00"))
                 End If
 
-                dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+                dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
                 If dt.Rows.Count > 0 Then
                     ' Grouping by the six-character prefix under a single month filter yields at
@@ -130,7 +130,7 @@ Partial Public Class frmLPMain3
                             SQL = GoodData_Year_sub_num(ii, dr.Item("ym"))
                         End If
 
-                        dt2 = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+                        dt2 = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
                         If dt2.Rows.Count > 0 Then
                             For Each dr2 As DataRow In dt2.Rows
                                 ' A group only exists when at least one patient matched, so den is
@@ -427,7 +427,7 @@ Partial Public Class frmLPMain3
             SQL = SQL & vbCrLf & " AND lg_symd LIKE '" & MySqlHelper.EscapeString(tYear) & Format((sprGood.Sheets(0).ActiveColumnIndex - 1), "00") & "%' "
             SQL = SQL & vbCrLf & " ORDER BY lg_chart  "
 
-            dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+            dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
             If dt.Rows.Count > 0 Then
 
@@ -493,7 +493,7 @@ Partial Public Class frmLPMain3
 
         End Select
 
-        dt = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count > 0 Then
 

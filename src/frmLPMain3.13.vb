@@ -179,7 +179,7 @@ Partial Public Class frmLPMain3
         End If
         sQuery = sQuery & " ORDER BY lr_index, lr_index2 "
 
-        dt = My_SELECT(modLPInspect.LocalDbConnection, sQuery, modLPInspect.Setup.OCSDBNm)
+        dt = My_SELECT(modLPInspect.LocalDbConnection, sQuery, modLPInspect.Setup.OcsDatabaseName)
         ' With no rows, every list button is switched off and False is returned. btnSearch_Click
         ' ignores the return value.
         If dt.Rows.Count > 0 Then
@@ -561,7 +561,7 @@ Partial Public Class frmLPMain3
         sQuery = sQuery & " WHERE lb_index = '" & Replace(sIndex1, "'", "''") & "' "
         ' lb_index2 is matched as two-digit text. "3" becomes "03", and a blank cell becomes "00".
         sQuery = sQuery & " AND lb_index2 = '" & Format(Val(sIndex2), "00") & "' "
-        dt = My_SELECT(modLPInspect.LocalDbConnection, sQuery, modLPInspect.Setup.OCSDBNm)
+        dt = My_SELECT(modLPInspect.LocalDbConnection, sQuery, modLPInspect.Setup.OcsDatabaseName)
         If dt.Rows.Count > 0 Then
             ' Appending "" turns a null column into an empty string before Trim.
             lblinfo.Text = Trim(dt.Rows(0)("lb_comment") & "") & vbCrLf & Trim(dt.Rows(0)("lb_info") & "")

@@ -11,7 +11,7 @@ Imports FarPoint.Win.Spread.Model
 Partial Public Class frmLPMain3
     Inherits DevComponents.DotNetBar.Metro.MetroAppForm
 
-    Private Sub cmbsMM_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbsMM.SelectedValueChanged
+    Private Sub cmbsMM_SelectedValueChanged(sender As Object, e As EventArgs) Handles SearchMonthBox.SelectedValueChanged
         ' And does not short-circuit, so ButtonVisible() runs even outside mode "I".
         If Not ButtonVisible() And OcsMode = "I" Then
             Application.Exit()

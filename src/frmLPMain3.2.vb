@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports ClickCrypt
+Imports cspClickCryptCSharp
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.Model
 Imports FarPoint.Win.Spread
@@ -43,11 +43,11 @@ Partial Public Class frmLPMain3
             End If
 
             ' Only OCS kind 1 sends anything. Any other value walks the months without sending.
-            Select Case Setup.OCS
+            Select Case Setup.OcsEnabledFlag
                 Case 1
                     ' The panels switch after the first month that returns True. Nothing here
                     ' switches them back, so later failures leave them as they are.
-                    If Clicksoft_Send(i, "") Then
+                    If Ixnenex_Send(i, "") Then
                         pnlIng.Visible = False
                         pnlJogun.Visible = True
                     End If

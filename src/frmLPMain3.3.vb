@@ -35,7 +35,7 @@ Partial Public Class frmLPMain3
         ' query so the two counts agree.
         If Chart <> "" Then SQL = SQL + " AND ldl_chart = '" + SqlStr(Chart) + "' "
 
-        dt = My_SELECT(OcsDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(OcsDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count = 0 Then
             dt = Nothing
@@ -67,7 +67,7 @@ Partial Public Class frmLPMain3
         ' Within one chart, rows come in descending ldl_dc order.
         SQL = SQL + " ORDER BY ldl_chart, ldl_dc DESC "
 
-        dt = My_SELECT(OcsDbConnection, SQL, Setup.OCSDBNm)
+        dt = My_SELECT(OcsDbConnection, SQL, Setup.OcsDatabaseName)
 
         If dt.Rows.Count > 0 Then
 
@@ -156,7 +156,7 @@ Partial Public Class frmLPMain3
 
                     End With
 
-                    My_EXECUTE(LocalDbConnection, iSQL, Setup.OCSDBNm)
+                    My_EXECUTE(LocalDbConnection, iSQL, Setup.OcsDatabaseName)
 
                     Dim uSQL As String = ""
                     ' These three run only after the REPLACE. Status2 is flipped to 'OK' only
@@ -174,7 +174,7 @@ Partial Public Class frmLPMain3
                     uSQL = uSQL + " AND ll_status1 = 'I' "
                     uSQL = uSQL + " AND ll_status2 = 'R' "
 
-                    My_EXECUTE(LocalDbConnection, uSQL, Setup.OCSDBNm)
+                    My_EXECUTE(LocalDbConnection, uSQL, Setup.OcsDatabaseName)
                 Else
 
                     DeleteList(ListR.Chart, ListR.AdmitDate, ListR.Symd)
@@ -224,7 +224,7 @@ Partial Public Class frmLPMain3
         ' Each table is cleared in its own Try so one failure shows a message while the other
         ' deletes still run. Failures are not passed back, so the copy goes ahead anyway.
         Try
-            My_EXECUTE(LocalDbConnection, dSQL, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, dSQL, Setup.OcsDatabaseName)
         Catch ex As Exception
             MsgBox("LPILIST DELETE=" + ex.Message)
         End Try
@@ -232,7 +232,7 @@ Partial Public Class frmLPMain3
         dSQL = "DELETE FROM LPIGOOD2 WHERE lg_symd like '" + SqlStr(Strings.Left(Ym, 6)) + "%' "
         If Chart <> "" Then dSQL = dSQL + " AND lg_chart = '" + SqlStr(Chart) + "' "
         Try
-            My_EXECUTE(LocalDbConnection, dSQL, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, dSQL, Setup.OcsDatabaseName)
         Catch ex As Exception
             MsgBox("LPIGOOD2 DELETE=" + ex.Message)
         End Try
@@ -240,7 +240,7 @@ Partial Public Class frmLPMain3
         dSQL = "DELETE FROM LPISTATS WHERE ls_symd like '" + SqlStr(Strings.Left(Ym, 6)) + "%' "
         If Chart <> "" Then dSQL = dSQL + " AND ls_chart = '" + SqlStr(Chart) + "' "
         Try
-            My_EXECUTE(LocalDbConnection, dSQL, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, dSQL, Setup.OcsDatabaseName)
         Catch ex As Exception
             MsgBox("LPISTATS DELETE=" + ex.Message)
         End Try
@@ -248,7 +248,7 @@ Partial Public Class frmLPMain3
         dSQL = "DELETE FROM LPISK2 WHERE lk_symd like '" + SqlStr(Strings.Left(Ym, 6)) + "%' "
         If Chart <> "" Then dSQL = dSQL + " AND lk_chart = '" + SqlStr(Chart) + "' "
         Try
-            My_EXECUTE(LocalDbConnection, dSQL, Setup.OCSDBNm)
+            My_EXECUTE(LocalDbConnection, dSQL, Setup.OcsDatabaseName)
         Catch ex As Exception
             MsgBox("LPISK2 DELETE=" + ex.Message)
         End Try
@@ -424,6 +424,182 @@ Partial Public Class frmLPMain3
             .ItemK2 = 0
             .Sucode = ""
             .Adl2 = 0
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills ListR from one ltcdrglist row, the mirror of LongpatientRecordClear: every field that
+    ''' the REPLACE INTO LPILIST in Ixnenex_Send writes. A null column leaves the cleared value.
+    ''' </summary>
+    Private Sub LongpatientRecordSet(ByVal dr As DataRow)
+        With ListR
+            If Not IsDBNull(dr("ldl_chart")) Then .Chart = Trim(dr("ldl_chart") & "")
+            If Not IsDBNull(dr("ldl_ibymd")) Then .AdmitDate = Trim(dr("ldl_ibymd") & "")
+            If Not IsDBNull(dr("ldl_startymd")) Then .Symd = Trim(dr("ldl_startymd") & "")
+            If Not IsDBNull(dr("ldl_wymd")) Then .WrittenDate = Trim(dr("ldl_wymd") & "")
+            If Not IsDBNull(dr("ldl_yoyangkiho")) Then .CareInsuranceCode = Trim(dr("ldl_yoyangkiho") & "")
+            If Not IsDBNull(dr("ldl_suname")) Then .Suname = Trim(dr("ldl_suname") & "")
+            ' The SELECT adds ldljumin through OCSDecryptSql: already plain text where the database
+            ' decrypts (mode Y), still encrypted in mode H, which OCSdecryptValue undoes.
+            If Not IsDBNull(dr("ldljumin")) Then .Jumin = OCSdecryptValue(Trim(dr("ldljumin") & ""))
+            If Not IsDBNull(dr("ldl_sex")) Then .Sex = Trim(dr("ldl_sex") & "")
+            If Not IsDBNull(dr("ldl_nai")) Then .Age = Trim(dr("ldl_nai") & "")
+            If Not IsDBNull(dr("ldl_gubun")) Then .Gubun = Trim(dr("ldl_gubun") & "")
+            If Not IsDBNull(dr("ldl_stay")) Then .Stay = Trim(dr("ldl_stay") & "")
+            If Not IsDBNull(dr("ldl_career")) Then .Career = Trim(dr("ldl_career") & "")
+            If Not IsDBNull(dr("ldl_bphigh")) Then .bphigh = dr("ldl_bphigh")
+            If Not IsDBNull(dr("ldl_bplow")) Then .bplow = dr("ldl_bplow")
+            If Not IsDBNull(dr("ldl_b1")) Then .ItemB1 = dr("ldl_b1")
+            If Not IsDBNull(dr("ldl_b2")) Then .ItemB2 = Trim(dr("ldl_b2") & "")
+            If Not IsDBNull(dr("ldl_c1")) Then .ItemC1 = Trim(dr("ldl_c1") & "")
+            If Not IsDBNull(dr("ldl_c2")) Then .ItemC2 = Trim(dr("ldl_c2") & "")
+            If Not IsDBNull(dr("ldl_c3")) Then .ItemC3 = Trim(dr("ldl_c3") & "")
+            If Not IsDBNull(dr("ldl_c4")) Then .ItemC4 = Trim(dr("ldl_c4") & "")
+            If Not IsDBNull(dr("ldl_c5_a")) Then .ItemC5A = Trim(dr("ldl_c5_a") & "")
+            If Not IsDBNull(dr("ldl_c5_b")) Then .ItemC5B = Trim(dr("ldl_c5_b") & "")
+            If Not IsDBNull(dr("ldl_c5_c")) Then .ItemC5C = Trim(dr("ldl_c5_c") & "")
+            If Not IsDBNull(dr("ldl_c5_d")) Then .ItemC5D = Trim(dr("ldl_c5_d") & "")
+            If Not IsDBNull(dr("ldl_c5_e")) Then .ItemC5E = Trim(dr("ldl_c5_e") & "")
+            If Not IsDBNull(dr("ldl_c5_f")) Then .ItemC5F = Trim(dr("ldl_c5_f") & "")
+            If Not IsDBNull(dr("ldl_c5_g")) Then .ItemC5G = Trim(dr("ldl_c5_g") & "")
+            If Not IsDBNull(dr("ldl_c5_h")) Then .ItemC5H = Trim(dr("ldl_c5_h") & "")
+            If Not IsDBNull(dr("ldl_c5_i")) Then .ItemC5I = Trim(dr("ldl_c5_i") & "")
+            If Not IsDBNull(dr("ldl_c5_j")) Then .ItemC5J = Trim(dr("ldl_c5_j") & "")
+            If Not IsDBNull(dr("ldl_c5_k")) Then .ItemC5K = Trim(dr("ldl_c5_k") & "")
+            If Not IsDBNull(dr("ldl_c5_l")) Then .ItemC5L = Trim(dr("ldl_c5_l") & "")
+            If Not IsDBNull(dr("ldl_c5_m")) Then .ItemC5M = Trim(dr("ldl_c5_m") & "")
+            If Not IsDBNull(dr("ldl_c5_n")) Then .ItemC5N = Trim(dr("ldl_c5_n") & "")
+            If Not IsDBNull(dr("ldl_c6_a")) Then .ItemC6A = Trim(dr("ldl_c6_a") & "")
+            If Not IsDBNull(dr("ldl_c6_b1")) Then .ItemC6B1 = dr("ldl_c6_b1")
+            If Not IsDBNull(dr("ldl_c6_b2")) Then .ItemC6B2 = Trim(dr("ldl_c6_b2") & "")
+            If Not IsDBNull(dr("ldl_d1")) Then .ItemD1 = dr("ldl_d1")
+            If Not IsDBNull(dr("ldl_d2")) Then .ItemD2 = dr("ldl_d2")
+            If Not IsDBNull(dr("ldl_d3")) Then .ItemD3 = dr("ldl_d3")
+            If Not IsDBNull(dr("ldl_d4")) Then .ItemD4 = dr("ldl_d4")
+            If Not IsDBNull(dr("ldl_d5")) Then .ItemD5 = dr("ldl_d5")
+            If Not IsDBNull(dr("ldl_d6")) Then .ItemD6 = dr("ldl_d6")
+            If Not IsDBNull(dr("ldl_d7")) Then .ItemD7 = dr("ldl_d7")
+            If Not IsDBNull(dr("ldl_d8")) Then .ItemD8 = dr("ldl_d8")
+            If Not IsDBNull(dr("ldl_d9")) Then .ItemD9 = dr("ldl_d9")
+            If Not IsDBNull(dr("ldl_d10")) Then .ItemD10 = dr("ldl_d10")
+            If Not IsDBNull(dr("ldl_d11")) Then .ItemD11 = dr("ldl_d11")
+            If Not IsDBNull(dr("ldl_d12_a")) Then .ItemD12A = dr("ldl_d12_a")
+            If Not IsDBNull(dr("ldl_d12_b")) Then .ItemD12B = dr("ldl_d12_b")
+            If Not IsDBNull(dr("ldl_d12_c")) Then .ItemD12C = dr("ldl_d12_c")
+            If Not IsDBNull(dr("ldl_e1")) Then .ItemE1 = dr("ldl_e1")
+            If Not IsDBNull(dr("ldl_e2")) Then .ItemE2 = dr("ldl_e2")
+            If Not IsDBNull(dr("ldl_e3_a")) Then .ItemE3A = dr("ldl_e3_a")
+            If Not IsDBNull(dr("ldl_e3_b")) Then .ItemE3B = dr("ldl_e3_b")
+            If Not IsDBNull(dr("ldl_e3_c")) Then .ItemE3C = dr("ldl_e3_c")
+            If Not IsDBNull(dr("ldl_e3_d")) Then .ItemE3D = dr("ldl_e3_d")
+            If Not IsDBNull(dr("ldl_e3_e")) Then .ItemE3E = dr("ldl_e3_e")
+            If Not IsDBNull(dr("ldl_e3_f")) Then .ItemE3F = dr("ldl_e3_f")
+            If Not IsDBNull(dr("ldl_e3_g")) Then .ItemE3G = dr("ldl_e3_g")
+            If Not IsDBNull(dr("ldl_e3_h")) Then .ItemE3H = dr("ldl_e3_h")
+            If Not IsDBNull(dr("ldl_f1_a")) Then .ItemF1A = dr("ldl_f1_a")
+            If Not IsDBNull(dr("ldl_f1_a1_a")) Then .ItemF1A1A = Trim(dr("ldl_f1_a1_a") & "")
+            If Not IsDBNull(dr("ldl_f1_a1_b1")) Then .ItemF1A1B1 = dr("ldl_f1_a1_b1")
+            If Not IsDBNull(dr("ldl_f1_a1_b2")) Then .ItemF1A1B2 = dr("ldl_f1_a1_b2")
+            If Not IsDBNull(dr("ldl_f1_a2_a")) Then .ItemF1A2A = Trim(dr("ldl_f1_a2_a") & "")
+            If Not IsDBNull(dr("ldl_f1_a2_b1")) Then .ItemF1A2B1 = dr("ldl_f1_a2_b1")
+            If Not IsDBNull(dr("ldl_f1_a2_b2")) Then .ItemF1A2B2 = Trim(dr("ldl_f1_a2_b2") & "")
+            If Not IsDBNull(dr("ldl_f1_b")) Then .ItemF1B = dr("ldl_f1_b")
+            If Not IsDBNull(dr("ldl_f1_c")) Then .ItemF1C = dr("ldl_f1_c")
+            If Not IsDBNull(dr("ldl_f1_d")) Then .ItemF1D = dr("ldl_f1_d")
+            If Not IsDBNull(dr("ldl_f1_e")) Then .ItemF1E = dr("ldl_f1_e")
+            If Not IsDBNull(dr("ldl_f1_f")) Then .ItemF1F = dr("ldl_f1_f")
+            If Not IsDBNull(dr("ldl_f1_g")) Then .ItemF1G = dr("ldl_f1_g")
+            If Not IsDBNull(dr("ldl_f1_h")) Then .ItemF1H = dr("ldl_f1_h")
+            If Not IsDBNull(dr("ldl_f1_i")) Then .ItemF1I = dr("ldl_f1_i")
+            If Not IsDBNull(dr("ldl_f1_j")) Then .ItemF1J = dr("ldl_f1_j")
+            If Not IsDBNull(dr("ldl_f1_k")) Then .ItemF1K = dr("ldl_f1_k")
+            If Not IsDBNull(dr("ldl_f1_l")) Then .ItemF1L = dr("ldl_f1_l")
+            If Not IsDBNull(dr("ldl_f1_m")) Then .ItemF1M = dr("ldl_f1_m")
+            If Not IsDBNull(dr("ldl_f1_n")) Then .ItemF1N = dr("ldl_f1_n")
+            If Not IsDBNull(dr("ldl_f1_o")) Then .ItemF1O = dr("ldl_f1_o")
+            If Not IsDBNull(dr("ldl_f1_p")) Then .ItemF1P = dr("ldl_f1_p")
+            If Not IsDBNull(dr("ldl_f1_q")) Then .ItemF1Q = dr("ldl_f1_q")
+            If Not IsDBNull(dr("ldl_f1_r")) Then .ItemF1R = dr("ldl_f1_r")
+            If Not IsDBNull(dr("ldl_f1_s")) Then .ItemF1S = dr("ldl_f1_s")
+            If Not IsDBNull(dr("ldl_f1_t")) Then .ItemF1T = dr("ldl_f1_t")
+            If Not IsDBNull(dr("ldl_f1_u")) Then .ItemF1U = dr("ldl_f1_u")
+            If Not IsDBNull(dr("ldl_f1_v")) Then .ItemF1V = dr("ldl_f1_v")
+            If Not IsDBNull(dr("ldl_f1_w")) Then .ItemF1W = dr("ldl_f1_w")
+            If Not IsDBNull(dr("ldl_f2_a")) Then .ItemF2A = dr("ldl_f2_a")
+            If Not IsDBNull(dr("ldl_f2_b")) Then .ItemF2B = dr("ldl_f2_b")
+            If Not IsDBNull(dr("ldl_f2_c")) Then .ItemF2C = dr("ldl_f2_c")
+            If Not IsDBNull(dr("ldl_f2_d")) Then .ItemF2D = dr("ldl_f2_d")
+            If Not IsDBNull(dr("ldl_f2_e")) Then .ItemF2E = dr("ldl_f2_e")
+            If Not IsDBNull(dr("ldl_f2_f")) Then .ItemF2F = dr("ldl_f2_f")
+            If Not IsDBNull(dr("ldl_f2_g")) Then .ItemF2G = dr("ldl_f2_g")
+            If Not IsDBNull(dr("ldl_f2_h")) Then .ItemF2H = dr("ldl_f2_h")
+            If Not IsDBNull(dr("ldl_g1_a")) Then .ItemG1A = dr("ldl_g1_a")
+            If Not IsDBNull(dr("ldl_g1_b")) Then .ItemG1B = dr("ldl_g1_b")
+            If Not IsDBNull(dr("ldl_g1_c")) Then .ItemG1C = dr("ldl_g1_c")
+            If Not IsDBNull(dr("ldl_g1_d")) Then .ItemG1D = dr("ldl_g1_d")
+            If Not IsDBNull(dr("ldl_g1_e")) Then .ItemG1E = dr("ldl_g1_e")
+            If Not IsDBNull(dr("ldl_g2_a")) Then .ItemG2A = dr("ldl_g2_a")
+            If Not IsDBNull(dr("ldl_g2_b")) Then .ItemG2B = dr("ldl_g2_b")
+            If Not IsDBNull(dr("ldl_g2_c")) Then .ItemG2C = dr("ldl_g2_c")
+            If Not IsDBNull(dr("ldl_g3_a")) Then .ItemG3A = dr("ldl_g3_a")
+            If Not IsDBNull(dr("ldl_g3_b")) Then .ItemG3B = dr("ldl_g3_b")
+            If Not IsDBNull(dr("ldl_g4")) Then .ItemG4 = dr("ldl_g4")
+            If Not IsDBNull(dr("ldl_h1")) Then .ItemH1 = dr("ldl_h1")
+            If Not IsDBNull(dr("ldl_h21_a")) Then .ItemH21A = dr("ldl_h21_a")
+            If Not IsDBNull(dr("ldl_h21_b1")) Then .ItemH21B1 = dr("ldl_h21_b1")
+            If Not IsDBNull(dr("ldl_h21_b2")) Then .ItemH21B2 = Trim(dr("ldl_h21_b2") & "")
+            If Not IsDBNull(dr("ldl_h22")) Then .ItemH22 = dr("ldl_h22")
+            If Not IsDBNull(dr("ldl_h3_a")) Then .ItemH3A = dr("ldl_h3_a")
+            If Not IsDBNull(dr("ldl_h3_b")) Then .ItemH3B = dr("ldl_h3_b")
+            If Not IsDBNull(dr("ldl_h4_a")) Then .ItemH4A = Trim(dr("ldl_h4_a") & "")
+            If Not IsDBNull(dr("ldl_h4_b")) Then .ItemH4B = Trim(dr("ldl_h4_b") & "")
+            If Not IsDBNull(dr("ldl_i1_a1")) Then .ItemI1A1 = Trim(dr("ldl_i1_a1") & "")
+            If Not IsDBNull(dr("ldl_i1_a2")) Then .ItemI1A2 = Trim(dr("ldl_i1_a2") & "")
+            If Not IsDBNull(dr("ldl_i1_a3")) Then .ItemI1A3 = Trim(dr("ldl_i1_a3") & "")
+            If Not IsDBNull(dr("ldl_i1_a4")) Then .ItemI1A4 = Trim(dr("ldl_i1_a4") & "")
+            If Not IsDBNull(dr("ldl_i1_b1")) Then .ItemI1B1 = Trim(dr("ldl_i1_b1") & "")
+            If Not IsDBNull(dr("ldl_i1_b2")) Then .ItemI1B2 = Trim(dr("ldl_i1_b2") & "")
+            If Not IsDBNull(dr("ldl_i1_b3")) Then .ItemI1B3 = Trim(dr("ldl_i1_b3") & "")
+            If Not IsDBNull(dr("ldl_i1_b4")) Then .ItemI1B4 = Trim(dr("ldl_i1_b4") & "")
+            If Not IsDBNull(dr("ldl_i2_a")) Then .ItemI2A = dr("ldl_i2_a")
+            If Not IsDBNull(dr("ldl_i2_b")) Then .ItemI2B = Trim(dr("ldl_i2_b") & "")
+            If Not IsDBNull(dr("ldl_i3")) Then .ItemI3 = dr("ldl_i3")
+            If Not IsDBNull(dr("ldl_i4_a")) Then .ItemI4A = dr("ldl_i4_a")
+            If Not IsDBNull(dr("ldl_i4_b")) Then .ItemI4B = dr("ldl_i4_b")
+            If Not IsDBNull(dr("ldl_i4_b1")) Then .ItemI4B1 = dr("ldl_i4_b1")
+            If Not IsDBNull(dr("ldl_i4_b2")) Then .ItemI4B2 = dr("ldl_i4_b2")
+            If Not IsDBNull(dr("ldl_i4_c")) Then .ItemI4C = dr("ldl_i4_c")
+            If Not IsDBNull(dr("ldl_i4_d")) Then .ItemI4D = dr("ldl_i4_d")
+            If Not IsDBNull(dr("ldl_i4_e")) Then .ItemI4E = dr("ldl_i4_e")
+            If Not IsDBNull(dr("ldl_i5_a")) Then .ItemI5A = dr("ldl_i5_a")
+            If Not IsDBNull(dr("ldl_i5_b")) Then .ItemI5B = dr("ldl_i5_b")
+            If Not IsDBNull(dr("ldl_i5_c")) Then .ItemI5C = dr("ldl_i5_c")
+            If Not IsDBNull(dr("ldl_i5_d")) Then .ItemI5D = dr("ldl_i5_d")
+            If Not IsDBNull(dr("ldl_i5_d1")) Then .ItemI5D1 = dr("ldl_i5_d1")
+            If Not IsDBNull(dr("ldl_i5_d2")) Then .ItemI5D2 = dr("ldl_i5_d2")
+            If Not IsDBNull(dr("ldl_i5_e")) Then .ItemI5E = dr("ldl_i5_e")
+            If Not IsDBNull(dr("ldl_i5_e1")) Then .ItemI5E1 = dr("ldl_i5_e1")
+            If Not IsDBNull(dr("ldl_i5_e2")) Then .ItemI5E2 = dr("ldl_i5_e2")
+            If Not IsDBNull(dr("ldl_i5_f")) Then .ItemI5F = dr("ldl_i5_f")
+            If Not IsDBNull(dr("ldl_i5_g")) Then .ItemI5G = dr("ldl_i5_g")
+            If Not IsDBNull(dr("ldl_j1")) Then .ItemJ1 = dr("ldl_j1")
+            If Not IsDBNull(dr("ldl_k1_a")) Then .ItemK1A = dr("ldl_k1_a")
+            If Not IsDBNull(dr("ldl_k1_b")) Then .ItemK1B = dr("ldl_k1_b")
+            If Not IsDBNull(dr("ldl_k1_c")) Then .ItemK1C = dr("ldl_k1_c")
+            If Not IsDBNull(dr("ldl_k1_d")) Then .ItemK1D = dr("ldl_k1_d")
+            If Not IsDBNull(dr("ldl_k1_e")) Then .ItemK1E = dr("ldl_k1_e")
+            If Not IsDBNull(dr("ldl_k1_f")) Then .ItemK1F = dr("ldl_k1_f")
+            If Not IsDBNull(dr("ldl_k1_g")) Then .ItemK1G = dr("ldl_k1_g")
+            If Not IsDBNull(dr("ldl_k1_h")) Then .ItemK1H = dr("ldl_k1_h")
+            If Not IsDBNull(dr("ldl_k1_i")) Then .ItemK1I = dr("ldl_k1_i")
+            If Not IsDBNull(dr("ldl_k1_j")) Then .ItemK1J = dr("ldl_k1_j")
+            If Not IsDBNull(dr("ldl_k1_k")) Then .ItemK1K = dr("ldl_k1_k")
+            If Not IsDBNull(dr("ldl_k1_l")) Then .ItemK1L = dr("ldl_k1_l")
+            If Not IsDBNull(dr("ldl_k2")) Then .ItemK2 = dr("ldl_k2")
+            If Not IsDBNull(dr("ldl_sucode")) Then .Sucode = Trim(dr("ldl_sucode") & "")
+            ' ll_adl is the ADL score that frmDetail's Save computes from the same four items.
+            .Adl2 = newADLGaesan(.ItemD5, .ItemD6, .ItemD8, .ItemD10)
         End With
 
     End Sub

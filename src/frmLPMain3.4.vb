@@ -52,7 +52,7 @@ Partial Public Class frmLPMain3
             SQL &= " AND ll_status2 = 'R' "
         End If
 
-        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If sDT.Rows.Count > 0 Then
             iTotCnt = sDT.Rows.Count
@@ -75,7 +75,7 @@ Partial Public Class frmLPMain3
             SQL &= " AND ll_status2 = 'R' "
         End If
 
-        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If sDT.Rows.Count > 0 Then
 
@@ -413,7 +413,7 @@ Partial Public Class frmLPMain3
                     SQL2 &= " '" & .down5_n & "', '" & .down5_d & "', '" & .pain_n & "', '" & .pain_d & "', '" & .adl2019_Geaseon_n & "' ,'" & .adl2019_Geaseon_d & "',  "
                     SQL2 &= " '" & .Adl2019UgNumerator & "', '" & .Adl2019UgDenominator & "', '" & .Ibilsu & "', '" & .Ibilsu_n & "', '" & .Ibilsu_d & "'   )"
 
-                    Call My_EXECUTE(LocalDbConnection, SQL2, Setup.OCSDBNm)
+                    Call My_EXECUTE(LocalDbConnection, SQL2, Setup.OcsDatabaseName)
 
                     ' The loop runs on the UI thread, so Refresh forces the progress label to
                     ' repaint for each patient.
@@ -449,7 +449,7 @@ Partial Public Class frmLPMain3
         SQL &= " AND ll_symd like '" & Strings.Left(Replace(PrevY.ToString(), "-", ""), 6) & "%' "
         SQL &= " ORDER BY ll_symd DESC LIMIT 1"
 
-        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        sDT = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If sDT.Rows.Count = 0 Then
             PrevLtcdrgSeek = Nothing

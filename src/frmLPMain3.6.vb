@@ -316,7 +316,7 @@ Partial Public Class frmLPMain3
         strSQL = strSQL & " WHERE lk_chart = '" & MySqlHelper.EscapeString(If(Chart, "")) & "' "
         ' Only the first six characters of Ymd are compared against lk_symd.
         strSQL = strSQL & " AND lk_symd = '" & MySqlHelper.EscapeString(Microsoft.VisualBasic.Left(Ymd, 6)) & "' "
-        dT = My_SELECT(LocalDbConnection, strSQL, Setup.OCSDBNm)
+        dT = My_SELECT(LocalDbConnection, strSQL, Setup.OcsDatabaseName)
 
         If dT.Rows.Count > 0 Then
             For Each dR As DataRow In dT.Rows
@@ -373,7 +373,7 @@ Partial Public Class frmLPMain3
         ' The bounds compare as strings, so E123 matches, while the three-character E10 sorts
         ' before E100 and does not.
         strSQL = strSQL & " AND lk_skcode >='E100' AND lk_skcode <= 'E149'"
-        dT = My_SELECT(LocalDbConnection, strSQL, Setup.OCSDBNm)
+        dT = My_SELECT(LocalDbConnection, strSQL, Setup.OcsDatabaseName)
         If dT.Rows.Count > 0 Then
             r = 1
         Else

@@ -28,7 +28,7 @@ Partial Public Class frmLPMain3
         SQL = SQL & " AND js_ymd like '" & Microsoft.VisualBasic.Left(Symd, 6) & "%' "
         SQL = SQL & " AND js_weibgu = '1' "
         ' The read passes a different third argument than the writes below, which use
-        ' Setup.OCSDBNm.
+        ' Setup.OcsDatabaseName.
         Rs = modCommon.My_SELECT(LocalDbConnection, SQL, "jinryo" & Setup.OcsSaup)
 
         If Rs.Rows.Count > 0 Then
@@ -41,7 +41,7 @@ Partial Public Class frmLPMain3
                 ' so the copy can be run again for the same month.
                 SqlS = " REPLACE INTO "
                 SqlS = SqlS & " LPISK2 VALUES ('" & MySqlHelper.EscapeString(Trim(dRR.Item("js_chart") & "")) & "', '" & Microsoft.VisualBasic.Left(Symd, 6) & "', " & i & ", '" & MySqlHelper.EscapeString(Trim(dRR.Item("js_ymd") & "")) & "', '" & MySqlHelper.EscapeString(Trim(dRR.Item("js_skcode") & "")) & "', '" & MySqlHelper.EscapeString(Trim(dRR.Item("js_specialcode") & "")) & "' ) "
-                modCommon.My_EXECUTE(LocalDbConnection, SqlS, Setup.OCSDBNm)
+                modCommon.My_EXECUTE(LocalDbConnection, SqlS, Setup.OcsDatabaseName)
             Next
         End If
         Rs = Nothing
@@ -101,7 +101,7 @@ Partial Public Class frmLPMain3
         ' Takes the earliest-written assessment of the previous month for the same admission.
         SQL = SQL & " ORDER BY ll_wymd LIMIT 1"
 
-        PrevdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        PrevdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If PrevdT.Rows.Count > 0 Then
             For Each dRR1 As DataRow In PrevdT.Rows
@@ -139,7 +139,7 @@ Partial Public Class frmLPMain3
         SQL = SQL & " AND ll_symd like '" & Microsoft.VisualBasic.Left(Replace(Prevdate.ToString(), "-", ""), 6) & "%' "
         SQL = SQL & " ORDER BY ll_wymd LIMIT 1"
 
-        PrevdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        PrevdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
         If PrevdT.Rows.Count > 0 Then
             Return PrevdT.Rows(0)
@@ -176,7 +176,7 @@ Partial Public Class frmLPMain3
             SQL = SQL & " AND ll_symd like '" & Microsoft.VisualBasic.Left(Replace(Prevdate.ToString(), "-", ""), 6) & "%' "
             SQL = SQL & " ORDER BY ll_wymd LIMIT 1"
 
-            PrevdTdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+            PrevdTdT = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
             If PrevdTdT.Rows.Count > 0 Then
                 For Each dRR1 As DataRow In PrevdTdT.Rows
@@ -335,7 +335,7 @@ Partial Public Class frmLPMain3
 
         SQL = SQL & " LIMIT 1 "
 
-        RS = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        RS = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
         If RS.Rows.Count > 0 Then
             If Trim(RS.Rows(0).Item("lk_specialcode") & "").ToString.ToUpper = "V000" Or Trim(RS.Rows(0).Item("lk_specialcode") & "").ToString.ToUpper = "V274" Then
                 NowV = True
@@ -350,7 +350,7 @@ Partial Public Class frmLPMain3
 
         SQL = SQL & " LIMIT 1 "
 
-        RS = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+        RS = modCommon.My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
         If RS.Rows.Count > 0 Then
             If Trim(RS.Rows(0).Item("lk_specialcode") & "").ToString.ToUpper = "V000" Or Trim(RS.Rows(0).Item("lk_specialcode") & "").ToString.ToUpper = "V274" Then
                 PrevV = True
@@ -402,7 +402,7 @@ Partial Public Class frmLPMain3
     ''' moves from 'R' to 'OK'. Rows whose ll_status1 is 'D' stay as they are. Nothing happens when
     ''' no chart is open.
     ''' </summary>
-    Private Sub frmLPMain3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmLPMain3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim SQL As String = ""
         Dim DT As DataTable
         Dim flag As Boolean = False
@@ -414,7 +414,7 @@ Partial Public Class frmLPMain3
             SQL = SQL & " AND ll_symd = '" & MySqlHelper.EscapeString(_ocsSymd & "") & "' "
             SQL = SQL & " AND ll_status1 <> 'D' "
             SQL = SQL & " AND ll_status2  ='R' "
-            DT = My_SELECT(LocalDbConnection, SQL, Setup.OCSDBNm)
+            DT = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
             If DT.Rows.Count > 0 Then
                 SQL = " UPDATE LPILIST SET ll_status2 = 'OK' "
@@ -423,7 +423,7 @@ Partial Public Class frmLPMain3
                 SQL = SQL & " AND ll_symd = '" & MySqlHelper.EscapeString(_ocsSymd & "") & "' "
                 SQL = SQL & " AND ll_status1 <> 'D' "
                 SQL = SQL & " AND ll_status2  ='R' "
-                My_EXECUTE(LocalDbConnection, SQL, Setup.OCSDBNm)
+                My_EXECUTE(LocalDbConnection, SQL, Setup.OcsDatabaseName)
             End If
             DT = Nothing
         End If

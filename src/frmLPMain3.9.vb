@@ -1,6 +1,6 @@
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
-Imports pelnodexModComSpread
+Imports cspModComSpread
 
 
 Partial Public Class frmLPMain3
@@ -10,7 +10,7 @@ Partial Public Class frmLPMain3
     ''' Launched with no command-line arguments, the form stays on the entry page. With arguments,
     ''' it runs the check for _ocsSymd and _ocsChart, then either shows the results or exits.
     ''' </summary>
-    Private Sub frmLPMain_Load(sender As Object, e As EventArgs)
+    Private Sub frmLPMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim Flag As Boolean = False
         Dim CurDate As String
@@ -291,7 +291,7 @@ Partial Public Class frmLPMain3
         sSql = sSql & " AND lb_visible = '0' "
         sSql = sSql & " ORDER by lb_index, lb_index2 "
 
-        dt1 = My_SELECT(LocalDbConnection, sSql, Setup.OCSDBNm)
+        dt1 = My_SELECT(LocalDbConnection, sSql, Setup.OcsDatabaseName)
 
         ' With no visible categories, the sheet is not reset and keeps its previous rows.
         If dt1.Rows.Count > 0 Then
@@ -309,7 +309,7 @@ Partial Public Class frmLPMain3
                 sSql = sSql & " AND lr_symd like '" & MySqlHelper.EscapeString(sYyMm) & "%' "
                 sSql = sSql & " ORDER BY lr_chart, lr_symd, lr_index, lr_index2 "
 
-                dt = My_SELECT(LocalDbConnection, sSql, Setup.OCSDBNm)
+                dt = My_SELECT(LocalDbConnection, sSql, Setup.OcsDatabaseName)
 
                 If dt.Rows.Count > 0 Then
                     For Each row1 As DataRow In dt.Rows

@@ -37,7 +37,7 @@ Partial Public Class frmLPMain3
         ' from the previous row's.
         sSql &= " ORDER BY lr_index, lr_index2, lr_chart, lr_symd "
 
-        dTbl = My_SELECT(LocalDbConnection, sSql, Setup.OCSDBNm)
+        dTbl = My_SELECT(LocalDbConnection, sSql, Setup.OcsDatabaseName)
 
         ' The sheet is cleared only for numeric types, so results for other types are added below
         ' the rows already shown.
@@ -169,12 +169,6 @@ Partial Public Class frmLPMain3
 
         dTbl = Nothing
     End Sub
-
-    Private Function SqlText(ByVal value As String) As String
-        ' Backslashes are doubled before quotes because MySQL reads a backslash as an escape in
-        ' string literals, so a trailing one would otherwise swallow the closing quote.
-        Return Replace(Replace(value, "\", "\\"), "'", "''")
-    End Function
 
     Private Sub MMSEList(ByVal tmpTbl As String)
     End Sub

@@ -7,17 +7,17 @@ Partial Public Class frmSetup
             Setup.dbType = .Cells(2, 1).Text
             Setup.dbIP = .Cells(3, 1).Value
             Setup.dbPort = .Cells(4, 1).Value
-            Setup.OCS = .Cells(6, 1).Text
+            Setup.OcsEnabledFlag = .Cells(6, 1).Text
             Setup.OCSdbType = .Cells(7, 1).Text
             Setup.OCSdbIP = .Cells(8, 1).Value
             Setup.OCSdbPort = .Cells(9, 1).Value
-            Setup.OCSDBNm = .Cells(10, 1).Value
+            Setup.OcsDatabaseName = .Cells(10, 1).Value
             Setup.OCSID = .Cells(11, 1).Value
-            Setup.OCSPW = .Cells(12, 1).Value
+            Setup.OcsPassword = .Cells(12, 1).Value
 
-            Setup.svrIP = .Cells(14, 1).Value
-            Setup.svrID = .Cells(15, 1).Value
-            Setup.svrPw = .Cells(16, 1).Value
+            Setup.ServerIp = .Cells(14, 1).Value
+            Setup.ServerUserId = .Cells(15, 1).Value
+            Setup.ServerPassword = .Cells(16, 1).Value
         End With
 
         IniFile_Write(SetupFile, "001", "INTERFACE", Setup.OcsInterface)
@@ -26,18 +26,18 @@ Partial Public Class frmSetup
         IniFile_Write(SetupFile, "002", "DBIP", Setup.dbIP)
         IniFile_Write(SetupFile, "002", "DBPORT", Setup.dbPort)
 
-        IniFile_Write(SetupFile, "003", "OCS", Setup.OCS)
+        IniFile_Write(SetupFile, "003", "OCS", Setup.OcsEnabledFlag)
         IniFile_Write(SetupFile, "003", "DATABASE", Setup.OCSdbType)
         IniFile_Write(SetupFile, "003", "DBIP", Setup.OCSdbIP)
         IniFile_Write(SetupFile, "003", "DBPORT", Setup.OCSdbPort)
-        IniFile_Write(SetupFile, "003", "DBNAME", Setup.OCSDBNm)
+        IniFile_Write(SetupFile, "003", "DBNAME", Setup.OcsDatabaseName)
         IniFile_Write(SetupFile, "003", "ID", Setup.OCSID)
-        IniFile_Write(SetupFile, "003", "PW", Setup.OCSPW)
+        IniFile_Write(SetupFile, "003", "PW", Setup.OcsPassword)
 
 
-        IniFile_Write(SetupFile, "004", "SERVERIP", Setup.svrIP)
-        IniFile_Write(SetupFile, "004", "SERVERID", Setup.svrID)
-        IniFile_Write(SetupFile, "004", "SERVERPW", Setup.svrPw)
+        IniFile_Write(SetupFile, "004", "SERVERIP", Setup.ServerIp)
+        IniFile_Write(SetupFile, "004", "SERVERID", Setup.ServerUserId)
+        IniFile_Write(SetupFile, "004", "SERVERPW", Setup.ServerPassword)
         Me.Dispose()
     End Sub
 

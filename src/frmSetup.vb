@@ -35,18 +35,18 @@ Partial Public Class frmSetup
 
                 ' This block is the hospital order-system database, kept apart from the local
                 ' database settings in rows 2-4.
-                .Cells(6, 1).Text = Setup.OCS
+                .Cells(6, 1).Text = Setup.OcsEnabledFlag
                 .Cells(7, 1).Text = Setup.OCSdbType
                 .Cells(8, 1).Text = Setup.OCSdbIP
                 .Cells(9, 1).Text = Setup.OCSdbPort
-                .Cells(10, 1).Text = Setup.OCSDBNm
+                .Cells(10, 1).Text = Setup.OcsDatabaseName
                 .Cells(11, 1).Text = Setup.OCSID
-                .Cells(12, 1).Text = Setup.OCSPW
+                .Cells(12, 1).Text = Setup.OcsPassword
 
                 ' The server connection settings fill the last three rows that this method loads.
-                .Cells(14, 1).Text = Setup.svrIP
-                .Cells(15, 1).Text = Setup.svrID
-                .Cells(16, 1).Text = Setup.svrPw
+                .Cells(14, 1).Text = Setup.ServerIp
+                .Cells(15, 1).Text = Setup.ServerUserId
+                .Cells(16, 1).Text = Setup.ServerPassword
             Else
                 ' Clearing covers rows 0 to 100, which includes every row the load branch fills.
                 ' Any row placed beyond 100 would keep its old text, and column 0 is not touched.

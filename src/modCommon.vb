@@ -1,4 +1,4 @@
-Imports pelnodexClickCryptCSharp
+Imports cspClickCryptCSharp
 Imports MySql.Data
 Imports MySql.Data.MySqlClient
 Imports System.Data.Odbc
@@ -12,7 +12,7 @@ Module modCommon
         Dim literalValue As String = MySqlHelper.EscapeString(Value & "")
         ' When OCS is not "1", the value goes in as a plain literal. When OCS is "1" and no
         ' dbType/dbEncrypt branch matches, the result is "".
-        If Setup.OCS = "1" Then
+        If Setup.OcsEnabledFlag = "1" Then
             If Trim(Setup.dbType) = "4" Then
                 ' HEX stores AES output as text. DecryptSql reverses it with UNHEX, then CASTs to
                 ' CHAR because AES_DECRYPT returns binary.

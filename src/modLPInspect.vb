@@ -16,8 +16,6 @@ Imports GrapeCity.Spreadsheet
 
 Module modLPInspect
     Public Const WM_COPYDATA As Integer = &H4A
-    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
-    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Int32
     Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Int64, ByVal wMsg As Int64, ByVal wParam As Int32, ByVal lParam As Object) As Int64
 
     Public LocalDbConnection As New MySql.Data.MySqlClient.MySqlConnection
@@ -597,7 +595,7 @@ Module modLPInspect
         Dim ConString As String
         Dim tmpCon As New MySql.Data.MySqlClient.MySqlConnection
         Try
-            ConString = "SERVER=203.0.113.10;"
+            ConString = "SERVER=" & Setup.ServerIp & ";"
             ConString = ConString & "PORT=3108;"
             ConString = ConString & "UID=root;"
             ConString = ConString & "PWD=SERVER_PASSWORD_PLACEHOLDER;"

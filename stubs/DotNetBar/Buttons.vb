@@ -1,0 +1,40 @@
+' Stand-in for DevComponents DotNetBar 2 (written for jalveNex, not the vendor's code).
+' ButtonX and LabelX: the WinForms button and label with the extra properties the forms set.
+
+Namespace DevComponents.DotNetBar
+
+    ''' <summary>A WinForms button. TextColor, when given, is the text colour.</summary>
+    Public Class ButtonX
+        Inherits Button
+
+        Private _textColor As Color = Color.Empty
+
+        Public Property ColorTable As eButtonColor
+        Public Property Style As eDotNetBarStyle
+        Public Property Symbol As String = ""
+        Public Property SymbolColor As Color = Color.Empty
+
+        Public Property TextColor As Color
+            Get
+                Return _textColor
+            End Get
+            Set(value As Color)
+                _textColor = value
+                If Not value.IsEmpty Then ForeColor = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>A WinForms label (text centred vertically) that accepts a transparent BackColor.</summary>
+    Public Class LabelX
+        Inherits Label
+
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            TextAlign = ContentAlignment.MiddleLeft
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle()
+    End Class
+
+End Namespace

@@ -1,0 +1,83 @@
+' Test helpers: the program's start as Sub Main runs it (without the message loop), private members reached
+' by name, the database stand-in queried directly, and the program run as its own process.
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+Friend Module Program
+    Friend ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Friend ReadOnly ExePath As String = IO.Path.Combine(Folder, "jalveNex.exe")
+    Private prepared As Boolean
+
+    ' Sub Main's steps before Application.Run: settings, both connections, the encryption mode, the tables.
+    Friend Sub Prepare()
+        If prepared Then Return
+        modLPInspect.Read_Setup()
+        CallShared(GetType(modLPInspect), "OPEN_Maria_DB", modLPInspect.LocalDbConnection, Setup.dbIP, Setup.dbPort, Setup.OcsDatabaseName, Setup.OCSID, Setup.OcsPassword)
+        CallShared(GetType(modLPInspect), "OPEN_Maria_DB", modLPInspect.OcsDbConnection, Setup.OcsDbIp, Setup.OCSdbPort, Setup.OcsDatabaseName, Setup.OCSID, Setup.OcsPassword)
+        CallShared(GetType(modLPInspect), "DBEncryptType")
+        For Each table As String In {"LPBase", "LPIStats", "LPIList", "LPIGood", "LPISK", "LPIResult"}
+            modLPInspect.Table_Create(table, Setup.OcsDatabaseName)
+        Next
+        prepared = True
+    End Sub
+
+    Friend Function CallShared(type As Type, name As String, ParamArray args As Object()) As Object
+        Return Invoke(type, Nothing, name, args)
+    End Function
+
+    Friend Function CallPrivate(target As Object, name As String, ParamArray args As Object()) As Object
+        Return Invoke(target.GetType(), target, name, args)
+    End Function
+
+    Private Function Invoke(type As Type, target As Object, name As String, args As Object()) As Object
+        Dim method As MethodInfo = type.GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static).
+            First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length)
+        Try
+            Return method.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    Friend Function Query(sql As String, ParamArray values As Object()) As DataTable
+        If Setup.OcsPassword Is Nothing Then modLPInspect.Read_Setup()
+        Using con As New MySqlConnection("SERVER=127.0.0.1;PORT=3108;UID=csuser;PWD=" & Setup.OcsPassword & ";DATABASE=cs2002;")
+            Dim cmd As New MySqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Dim table As New DataTable
+            con.Open()
+            table.Load(cmd.ExecuteReader())
+            Return table
+        End Using
+    End Function
+
+    ' Runs jalveNex.exe with the given arguments, hands the running process to check, then ends it.
+    Friend Function RunProgram(arguments As String, check As Func(Of Process, Boolean), seconds As Integer) As Boolean
+        Dim info As New ProcessStartInfo("mono", """" & ExePath & """ " & arguments) With {.UseShellExecute = False, .WorkingDirectory = Folder}
+        Using p As Process = Process.Start(info)
+            Dim until As Date = Date.Now.AddSeconds(seconds)
+            Try
+                Do While Date.Now < until
+                    If check(p) Then Return True
+                    Threading.Thread.Sleep(500)
+                Loop
+                Return False
+            Finally
+                If Not p.HasExited Then p.Kill()
+            End Try
+        End Using
+    End Function
+
+    ' The titles of the windows on the X display.
+    Friend Function WindowTitles() As String
+        Dim info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        info.EnvironmentVariables("LANG") = "C.UTF-8"
+        Using p As Process = Process.Start(info)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
+    End Function
+End Module

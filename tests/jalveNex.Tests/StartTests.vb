@@ -1,0 +1,16 @@
+' Job 1: the start with no arguments.
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartCreatesTheTablesCopiesTheRulesAndShowsTheMainWindowWithTheYearList()
+        Query("DROP TABLE IF EXISTS LPIRESULT")
+        Query("DROP TABLE IF EXISTS LPBASE")
+        Dim shown As Boolean = RunProgram("", Function(p)
+                                                  Dim titles As String = WindowTitles()
+                                                  Return titles.Contains("""장기요양 점검표 분석 프로그램""") AndAlso titles.Contains("""" & Date.Now.Year & """")
+                                              End Function, 90)
+        Assert.True(shown)
+        Assert.Equal(Query("SELECT COUNT(*) FROM test.LPBASE").Rows(0)(0), Query("SELECT COUNT(*) FROM LPBASE").Rows(0)(0))
+        Assert.Equal(0L, Query("SELECT COUNT(*) FROM LPIRESULT").Rows(0)(0))
+    End Sub
+End Class
