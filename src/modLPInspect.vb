@@ -1546,9 +1546,9 @@ Module modLPInspect
 
     Public Sub DeleteList(ByVal Chart As String, ByVal ibYmd As String, ByVal Symd As String)
         Dim SqlStr As String
-        Dim chartValue As String = MySqlHelper.EscapeString(_ocsChart & "")
-        Dim admitValue As String = MySqlHelper.EscapeString(OcsAdmitDate & "")
-        Dim symdValue As String = MySqlHelper.EscapeString(_ocsSymd & "")
+        Dim chartValue As String = MySqlHelper.EscapeString(Chart & "")
+        Dim admitValue As String = MySqlHelper.EscapeString(ibYmd & "")
+        Dim symdValue As String = MySqlHelper.EscapeString(Symd & "")
 
         SqlStr = " UPDATE LPILIST SET ll_status2 = 'R' "
         SqlStr = SqlStr & " WHERE ll_chart = '" & chartValue & "' "

@@ -19,7 +19,7 @@
 --                    62.0 kg -> 58.5 kg (-5.6 %) -> weight-loss rule (lb_index 2) and 2019 down5;
 --                    October HbA1c older than three months -> rule 99 05 in October; fever (G1C) in
 --                    November -> rule 99 02.
---   10000003 박정숙  bedfast (all D 4, D11 1), stage-2 sore in Oct, two stage-2 and one stage-3 in Nov,
+--   10000003 박정숙  MMSE 9 (Sep and Oct 2025); bedfast (all D 4, D11 1), stage-2 sore in Oct, two stage-2 and one stage-3 in Nov,
 --                    no sore care (I5A/B/D 0) -> new/worse pressure-sore indicators, rules 3 16, 4 15,
 --                    pressure-sore rules (lb_index 1, October had sores); C5N 1 with D > 3 -> rule C 09;
 --                    not weighed -> rule H 02 does not fire (empty weighing date); bedfast -> rule 99 01,
@@ -93,7 +93,7 @@ INSERT INTO ltcdrglist SET ldl_auto = 3,
     ldl_yoyangkiho = '31234567', ldl_suname = '박정숙', ldl_jumin = 'qLt48d3NviyVH3cvzHPR5oVBLEVyeLLUO1jeZkGTaEE=',
     ldl_sex = 'F', ldl_nai = '88', ldl_gubun = '2', ldl_stay = '1', ldl_career = '0',
     ldl_bphigh = 118, ldl_bplow = 70,
-    ldl_c1 = '1', ldl_c2 = '3', ldl_c3 = '2', ldl_c5_n = '1',
+    ldl_c1 = '1', ldl_c2 = '3', ldl_c3 = '2', ldl_c5_n = '1', ldl_c6_a = '1', ldl_c6_b1 = 9, ldl_c6_b2 = '20250920',
     ldl_d1 = 4, ldl_d2 = 4, ldl_d3 = 4, ldl_d4 = 4, ldl_d5 = 4, ldl_d6 = 4, ldl_d7 = 4, ldl_d8 = 4, ldl_d9 = 4, ldl_d10 = 4, ldl_d11 = 1,
     ldl_e1 = 3, ldl_e2 = 3,
     ldl_h21_a = 0, ldl_h21_b1 = 0, ldl_h21_b2 = '',
@@ -197,7 +197,7 @@ INSERT INTO ltcdrglist SET ldl_auto = 11,
     ldl_yoyangkiho = '31234567', ldl_suname = '박정숙', ldl_jumin = 'YIsknOxbiRP1CykBAri7szu1aVaiYvoZoVP33w2yW4A=',
     ldl_sex = 'F', ldl_nai = '88', ldl_gubun = '2', ldl_stay = '1', ldl_career = '0',
     ldl_bphigh = 116, ldl_bplow = 68,
-    ldl_c1 = '1', ldl_c2 = '3', ldl_c3 = '2', ldl_c5_n = '1',
+    ldl_c1 = '1', ldl_c2 = '3', ldl_c3 = '2', ldl_c5_n = '1', ldl_c6_a = '1', ldl_c6_b1 = 9, ldl_c6_b2 = '20251020',
     ldl_d1 = 4, ldl_d2 = 4, ldl_d3 = 4, ldl_d4 = 4, ldl_d5 = 4, ldl_d6 = 4, ldl_d7 = 4, ldl_d8 = 4, ldl_d9 = 4, ldl_d10 = 4, ldl_d11 = 1,
     ldl_e1 = 3, ldl_e2 = 3,
     ldl_h21_a = 0, ldl_h21_b1 = 0, ldl_h21_b2 = '', ldl_h3_a = 1, ldl_h4_a = 3, ldl_h4_b = 3,

@@ -8,6 +8,39 @@ Friend Module Program
     Friend ReadOnly ExePath As String = IO.Path.Combine(Folder, "jalveNex.exe")
     Private prepared As Boolean
 
+    Private sent As Boolean
+
+    ' The seed data fresh from the MariaDB stand-in, then the send page's batch send of October and November 2025.
+    Friend Function SendSeedMonths() As frmLPMain3
+        Dim script As String = IO.Path.GetFullPath(IO.Path.Combine(Folder, "../../../../../stubs/mariadb/start.sh"))
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", """" & script & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+        End Using
+        prepared = False
+        Prepare()
+        Dim form As New frmLPMain3
+        form.cmbYY1.Text = "2025"
+        form.cmbMM1.Text = "10"
+        form.cmbYY2.Text = "2025"
+        form.cmbMM2.Text = "11"
+        form.cmbJogun.Text = "01 2018년 7차 기준"
+        CallPrivate(form, "cmdSend_Click", form.cmdSend, EventArgs.Empty)
+        sent = True
+        Return form
+    End Function
+
+    ' The sent months, sent again only where an earlier test changed them.
+    Friend Function SentForm() As frmLPMain3
+        If sent Then Return New frmLPMain3
+        Return SendSeedMonths()
+    End Function
+
+    ' Tests that change the sent data say so, so that the next test sends again.
+    Friend Sub Changed()
+        sent = False
+    End Sub
+
     ' Sub Main's steps before Application.Run: settings, both connections, the encryption mode, the tables.
     Friend Sub Prepare()
         If prepared Then Return
@@ -70,6 +103,11 @@ Friend Module Program
         End Using
     End Function
 
+    ' Whether the program set a control visible (Visible also asks whether the form is shown; Mono keeps the setting here).
+    Friend Function SetVisible(control As Control) As Boolean
+        Return CBool(GetType(Control).GetField("is_visible", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(control))
+    End Function
+
     ' The titles of the windows on the X display.
     Friend Function WindowTitles() As String
         Dim info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
@@ -81,3 +119,30 @@ Friend Module Program
         End Using
     End Function
 End Module
+
+' Answers every message box that the program shows while it lives, and keeps what they said.
+Friend Class MessageBoxes
+    Implements IDisposable
+    Friend ReadOnly Texts As New List(Of String)
+    Private ReadOnly answer As DialogResult
+    Private ReadOnly timer As New Timer With {.Interval = 100}
+
+    Friend Sub New(answer As DialogResult)
+        Me.answer = answer
+        AddHandler timer.Tick, AddressOf Answer_Tick
+        timer.Start()
+    End Sub
+
+    Private Sub Answer_Tick(sender As Object, e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+            Dim said As IEnumerable(Of String) = box.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(box)))
+            Texts.Add(String.Join(" | ", said))
+            box.DialogResult = answer
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+End Class
