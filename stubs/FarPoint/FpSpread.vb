@@ -2,6 +2,7 @@
 ' FpSpread: a WinForms control that draws its active sheet (column captions, cells, row numbers),
 ' scrolls when the sheet is larger than the control, shows a sheet tab strip when it holds more than
 ' one visible sheet, and raises the click events. SafePrint sends a sheet to the printer stand-in.
+' A cell's text can be edited in place in a text box (see "in-place editing" below for which cells).
 
 Imports System.ComponentModel
 Imports FarPoint.Win.Spread.CellType
@@ -76,6 +77,11 @@ Namespace FarPoint.Win.Spread
         Private _hPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
         Private _vPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
         Private _tabStripRatio As Double = 0.5
+        Private _editor As CellEditor
+        Private _editSheet As SheetView
+        Private _editRow As Integer = -1
+        Private _editCol As Integer = -1
+        Private _editOriginal As String
 
         Public Sub New()
             _sheets = New SheetViewCollection(Me)
@@ -119,6 +125,7 @@ Namespace FarPoint.Win.Spread
             Set(value As Integer)
                 If _sheets.Count > 0 Then value = Math.Max(0, Math.Min(value, _sheets.Count - 1)) Else value = Math.Max(0, value)
                 If value <> _activeIndex Then
+                    EndEdit(True)
                     _activeIndex = value
                     _topRow = 0
                     _leftCol = 0
@@ -410,6 +417,18 @@ Namespace FarPoint.Win.Spread
             Dim st As Drawing2D.GraphicsState = g.Save()
             g.SetClip(L.DataRect)
             SheetRenderer.DrawCells(g, sheet, L.Rows, L.Cols, False, 1.0F, Color.White)
+            If _editSheet IsNot Nothing Then
+                Dim cellRect As Rectangle
+                If _editSheet Is sheet AndAlso EditCellRect(L, cellRect) Then
+                    PlaceEditor(L, cellRect)
+                    Using b As New SolidBrush(_editor.BackColor)
+                        g.FillRectangle(b, cellRect)
+                    End Using
+                Else
+                    ' The cell scrolled out of view, or the sheet changed under the editor.
+                    EndEdit(True)
+                End If
+            End If
             DrawActiveCell(g, sheet, L)
             g.Restore(st)
 
@@ -522,6 +541,15 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If _editSheet IsNot Nothing Then
+                ' A click in the edited cell (beside its text box) keeps editing; anywhere else commits.
+                Dim r, c As Integer
+                If HitTest(e.Location, r, c) = HitKind.Cell AndAlso r = _editRow AndAlso c = _editCol Then
+                    _editor.Focus()
+                    Return
+                End If
+                EndEdit(True)
+            End If
             If CanFocus Then Focus()
             MyBase.OnMouseDown(e)
         End Sub
@@ -556,6 +584,7 @@ Namespace FarPoint.Win.Spread
             Select Case HitTest(e.Location, r, c)
                 Case HitKind.Cell
                     OnCellDoubleClick(New CellClickEventArgs(r, c))
+                    If e.Button = MouseButtons.Left Then BeginEdit(r, c, Nothing)
                 Case HitKind.ColumnHeader
                     OnCellDoubleClick(New CellClickEventArgs(r, c, True, False))
                 Case HitKind.RowHeader
@@ -570,6 +599,205 @@ Namespace FarPoint.Win.Spread
             v = Math.Max(_vbar.Minimum, Math.Min(v, _vbar.Maximum - _vbar.LargeChange + 1))
             _vbar.Value = v
         End Sub
+
+        ' ---- keyboard ----
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.Handled OrElse e.KeyData <> Keys.F2 Then Return
+            Dim r, c As Integer
+            If ActiveCellOf(r, c) Then BeginEdit(r, c, Nothing)
+            e.Handled = True
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            If e.Handled OrElse Char.IsControl(e.KeyChar) Then Return
+            Dim r, c As Integer
+            If ActiveCellOf(r, c) AndAlso BeginEdit(r, c, CStr(e.KeyChar)) Then e.Handled = True
+        End Sub
+
+        ''' <summary>The active cell of the active sheet (the spanning cell over it, if any).</summary>
+        Private Function ActiveCellOf(ByRef row As Integer, ByRef column As Integer) As Boolean
+            Dim sheet As SheetView = ActiveSheet
+            If sheet Is Nothing Then Return False
+            Dim rs, cs As Integer
+            SheetRenderer.AnchorOf(SheetRenderer.BuildSpans(sheet.Cells, sheet.RowCount, sheet.ColumnCount),
+                                   sheet.ActiveRowIndex, sheet.ActiveColumnIndex, row, column, rs, cs)
+            Return True
+        End Function
+
+        ' ---- in-place editing ----
+        ' A data cell of the active sheet can be edited when all of these hold:
+        '  - no handler is attached to CellDoubleClick (a grid that handles the double-click uses it as
+        '    its action, e.g. opening a form for the row, and stays read-only);
+        '  - the cell lies inside RowCount x ColumnCount and its row and column are visible;
+        '  - its column is not Locked;
+        '  - its cell type (own, column's or named style's) is not a CheckBoxCellType (a click toggles
+        '    those) and not a TextCellType with Static set.
+        ' Editing starts on a double-click, on F2 (both keep the text) or on typing a character (which
+        ' replaces the text when EditModeReplace is set and is added to its end otherwise). Enter, a
+        ' click elsewhere or the text box losing focus commits the text into the cell; Escape cancels.
+
+        Private Function CanEdit(sheet As SheetView, row As Integer, column As Integer) As Boolean
+            If sheet Is Nothing OrElse CellDoubleClickEvent IsNot Nothing Then Return False
+            If row < 0 OrElse column < 0 OrElse row >= sheet.RowCount OrElse column >= sheet.ColumnCount Then Return False
+            If Not sheet.Rows.IsVisible(row) OrElse Not sheet.Columns.IsVisible(column) Then Return False
+            Dim col As Column = sheet.Columns.Find(column)
+            If col IsNot Nothing AndAlso col.Locked Then Return False
+            Dim ct As ICellType = sheet.ResolveCellType(row, column)
+            If TypeOf ct Is CheckBoxCellType Then Return False
+            Dim t As TextCellType = TryCast(ct, TextCellType)
+            If t IsNot Nothing AndAlso t.Static Then Return False
+            Return True
+        End Function
+
+        ''' <summary>Opens the text box over row, column of the active sheet. typed is Nothing to keep the
+        ''' cell's text, or the character the user typed. Returns False when the cell is not editable.</summary>
+        Private Function BeginEdit(row As Integer, column As Integer, typed As String) As Boolean
+            Dim sheet As SheetView = ActiveSheet
+            If Not CanEdit(sheet, row, column) Then Return False
+            EndEdit(True)
+            If _editor Is Nothing Then
+                _editor = New CellEditor(Me)
+                _editor.Visible = False
+                Controls.Add(_editor)
+            End If
+
+            Dim cl As Cell = sheet.Cells.Find(row, column)
+            Dim original As String = If(cl Is Nothing, "", cl.Text)
+            Dim t As TextCellType = TryCast(sheet.ResolveCellType(row, column), TextCellType)
+            Dim maxLen As Integer = If(t IsNot Nothing AndAlso t.MaxLength > 0, t.MaxLength, 32767)
+            Dim text As String = original
+            If typed IsNot Nothing Then
+                If EditModeReplace Then
+                    text = typed
+                ElseIf original.Length < maxLen Then
+                    text = original & typed
+                End If
+            End If
+
+            _editor.Multiline = t IsNot Nothing AndAlso t.Multiline
+            _editor.WordWrap = _editor.Multiline AndAlso t.WordWrap
+            _editor.AcceptsReturn = False
+            _editor.PasswordChar = If(t IsNot Nothing, t.PasswordChar, ChrW(0))
+            _editor.MaxLength = maxLen
+            _editor.Font = FontTools.Usable(sheet.ResolveFont(row, column))
+            Dim back As Color = sheet.ResolveBackColor(row, column)
+            _editor.BackColor = If(back.IsEmpty OrElse back.A < 255, Color.White, back)
+            Dim fore As Color = sheet.ResolveForeColor(row, column)
+            _editor.ForeColor = If(fore.IsEmpty, Color.Black, fore)
+            Dim ha As CellHorizontalAlignment = sheet.ResolveHAlign(row, column)
+            If ha = CellHorizontalAlignment.General Then
+                ha = If(cl IsNot Nothing AndAlso Cell.IsNumber(cl.RawValue), CellHorizontalAlignment.Right, CellHorizontalAlignment.Left)
+            End If
+            _editor.TextAlign = If(ha = CellHorizontalAlignment.Center, System.Windows.Forms.HorizontalAlignment.Center,
+                                If(ha = CellHorizontalAlignment.Right, System.Windows.Forms.HorizontalAlignment.Right,
+                                   System.Windows.Forms.HorizontalAlignment.Left))
+            _editor.Text = text
+
+            _editSheet = sheet
+            _editRow = row
+            _editCol = column
+            _editOriginal = original
+            Dim L As ViewLayout = ComputeLayout()
+            Dim cellRect As Rectangle
+            If Not EditCellRect(L, cellRect) Then
+                ' Not in view (e.g. the active cell was scrolled away): nothing to edit on.
+                _editSheet = Nothing
+                _editRow = -1
+                _editCol = -1
+                _editOriginal = Nothing
+                Return False
+            End If
+            PlaceEditor(L, cellRect)
+            _editor.Visible = True
+            _editor.Focus()
+            _editor.SelectionStart = _editor.TextLength
+            _editor.SelectionLength = 0
+            Invalidate()
+            Return True
+        End Function
+
+        ''' <summary>Closes the text box; with commit True a changed text becomes the cell's Text (and Value).</summary>
+        Private Sub EndEdit(commit As Boolean)
+            If _editSheet Is Nothing Then Return
+            Dim sheet As SheetView = _editSheet
+            Dim r As Integer = _editRow
+            Dim c As Integer = _editCol
+            Dim text As String = _editor.Text
+            Dim changed As Boolean = commit AndAlso Not String.Equals(text, _editOriginal, StringComparison.Ordinal)
+            _editSheet = Nothing
+            _editRow = -1
+            _editCol = -1
+            _editOriginal = Nothing
+            If _editor.ContainsFocus AndAlso CanFocus Then Focus()
+            _editor.Visible = False
+            If changed AndAlso r < sheet.RowCount AndAlso c < sheet.ColumnCount Then sheet.Cells.Get(r, c).Text = text
+            Invalidate()
+        End Sub
+
+        ''' <summary>The on-screen rectangle of the edited cell, clipped to the data area.</summary>
+        Private Function EditCellRect(L As ViewLayout, ByRef rect As Rectangle) As Boolean
+            Dim sheet As SheetView = L.Sheet
+            If sheet Is Nothing OrElse _editSheet IsNot sheet Then Return False
+            If _editRow >= sheet.RowCount OrElse _editCol >= sheet.ColumnCount Then Return False
+            Dim ar, ac, rs, cs As Integer
+            SheetRenderer.AnchorOf(SheetRenderer.BuildSpans(sheet.Cells, sheet.RowCount, sheet.ColumnCount), _editRow, _editCol, ar, ac, rs, cs)
+            Dim x1, x2, y1, y2 As Single
+            If Not L.Cols.Extent(ac, cs, x1, x2) OrElse Not L.Rows.Extent(ar, rs, y1, y2) Then Return False
+            rect = Rectangle.Intersect(Rectangle.Round(New RectangleF(x1, y1, x2 - x1, y2 - y1)), L.DataRect)
+            Return rect.Width > 6 AndAlso rect.Height > 4
+        End Function
+
+        ''' <summary>Puts the text box inside the cell's border: the full cell when multi-line, else one
+        ''' line high and centred vertically.</summary>
+        Private Sub PlaceEditor(L As ViewLayout, cellRect As Rectangle)
+            Dim inner As Rectangle = Rectangle.Inflate(cellRect, -3, -2)
+            If inner.Width < 1 OrElse inner.Height < 1 Then inner = cellRect
+            Dim b As Rectangle = inner
+            If Not _editor.Multiline Then
+                Dim h As Integer = Math.Min(inner.Height, _editor.PreferredHeight)
+                b = New Rectangle(inner.X, inner.Y + (inner.Height - h) \ 2, inner.Width, h)
+            End If
+            If _editor.Bounds <> b Then _editor.Bounds = b
+        End Sub
+
+        ''' <summary>The in-place text box. Enter commits, Escape cancels, losing focus commits, and in a
+        ''' multi-line cell Shift+Enter or Ctrl+Enter types a line break.</summary>
+        Private Class CellEditor
+            Inherits TextBox
+
+            Private ReadOnly _grid As FpSpread
+
+            Friend Sub New(grid As FpSpread)
+                _grid = grid
+                BorderStyle = BorderStyle.None
+                TabStop = False
+            End Sub
+
+            Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+                Select Case keyData
+                    Case Keys.Enter
+                        _grid.EndEdit(True)
+                        Return True
+                    Case Keys.Escape
+                        _grid.EndEdit(False)
+                        Return True
+                    Case Keys.Enter Or Keys.Shift, Keys.Enter Or Keys.Control
+                        If Multiline Then
+                            SelectedText = vbCrLf
+                            Return True
+                        End If
+                End Select
+                Return MyBase.ProcessCmdKey(msg, keyData)
+            End Function
+
+            Protected Overrides Sub OnLostFocus(e As EventArgs)
+                MyBase.OnLostFocus(e)
+                _grid.EndEdit(True)
+            End Sub
+        End Class
 
     End Class
 

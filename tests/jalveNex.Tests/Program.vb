@@ -17,8 +17,7 @@ Friend Module Program
             p.StandardOutput.ReadToEnd()
             p.WaitForExit()
         End Using
-        prepared = False
-        Prepare()
+        If prepared Then CreateTables() Else Prepare()
         Dim form As New frmLPMain3
         form.cmbYY1.Text = "2025"
         form.cmbMM1.Text = "10"
@@ -48,10 +47,14 @@ Friend Module Program
         CallShared(GetType(modLPInspect), "OPEN_Maria_DB", modLPInspect.LocalDbConnection, Setup.dbIP, Setup.dbPort, Setup.OcsDatabaseName, Setup.OCSID, Setup.OcsPassword)
         CallShared(GetType(modLPInspect), "OPEN_Maria_DB", modLPInspect.OcsDbConnection, Setup.OcsDbIp, Setup.OCSdbPort, Setup.OcsDatabaseName, Setup.OCSID, Setup.OcsPassword)
         CallShared(GetType(modLPInspect), "DBEncryptType")
+        CreateTables()
+        prepared = True
+    End Sub
+
+    Private Sub CreateTables()
         For Each table As String In {"LPBase", "LPIStats", "LPIList", "LPIGood", "LPISK", "LPIResult"}
             modLPInspect.Table_Create(table, Setup.OcsDatabaseName)
         Next
-        prepared = True
     End Sub
 
     Friend Function CallShared(type As Type, name As String, ParamArray args As Object()) As Object
@@ -120,26 +123,46 @@ Friend Module Program
     End Function
 End Module
 
-' Answers every message box that the program shows while it lives, and keeps what they said.
-Friend Class MessageBoxes
+' Acts on each form of the named type that the program shows modally while this lives; a message box is
+' answered and what it said is kept. A failure inside the action closes the form and is thrown by Check.
+Friend Class Modal
     Implements IDisposable
     Friend ReadOnly Texts As New List(Of String)
-    Private ReadOnly answer As DialogResult
+    Private ReadOnly typeName As String
+    Private ReadOnly action As Action(Of Form)
     Private ReadOnly timer As New Timer With {.Interval = 100}
+    Private failure As Exception
 
-    Friend Sub New(answer As DialogResult)
-        Me.answer = answer
-        AddHandler timer.Tick, AddressOf Answer_Tick
+    Friend Sub New(typeName As String, action As Action(Of Form))
+        Me.typeName = typeName
+        Me.action = action
+        AddHandler timer.Tick, AddressOf Modal_Tick
         timer.Start()
     End Sub
 
-    Private Sub Answer_Tick(sender As Object, e As EventArgs)
-        For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-            Dim said As IEnumerable(Of String) = box.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(box)))
-            Texts.Add(String.Join(" | ", said))
-            box.DialogResult = answer
+    Friend Shared Function Answer(result As DialogResult) As Modal
+        Dim boxes As Modal = Nothing
+        boxes = New Modal("MessageBoxForm", Sub(box)
+                                                boxes.Texts.Add(String.Join(" | ", box.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                    Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(box)))))
+                                                box.DialogResult = result
+                                            End Sub)
+        Return boxes
+    End Function
+
+    Private Sub Modal_Tick(sender As Object, e As EventArgs)
+        For Each shown As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = typeName AndAlso f.Visible).ToList()
+            Try
+                action(shown)
+            Catch ex As Exception
+                failure = ex
+                shown.Close()
+            End Try
         Next
+    End Sub
+
+    Friend Sub Check()
+        If failure IsNot Nothing Then Throw New Exception("In the modal form: " & failure.Message, failure)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

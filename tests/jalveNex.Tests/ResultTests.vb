@@ -69,12 +69,12 @@ Public Class ResultTests
         Using form As frmLPMain3 = November()
             form.btnSub2.PerformClick()
             Dim before As Integer = IO.Directory.GetFiles(folder, "*.png").Length
-            Using answers As New MessageBoxes(DialogResult.No)
+            Using answers As Modal = Modal.Answer(DialogResult.No)
                 CallPrivate(form, "btnPrint_Click_1", form.btnPrint, EventArgs.Empty)
                 Assert.Equal(1, answers.Texts.Count)
             End Using
             Assert.Equal(before, IO.Directory.GetFiles(folder, "*.png").Length)
-            Using answers As New MessageBoxes(DialogResult.Yes)
+            Using answers As Modal = Modal.Answer(DialogResult.Yes)
                 CallPrivate(form, "btnPrint_Click_1", form.btnPrint, EventArgs.Empty)
             End Using
             Dim pages As String() = IO.Directory.GetFiles(folder, "*.png")

@@ -5,6 +5,7 @@ Public Class StartTests
     Public Sub StartCreatesTheTablesCopiesTheRulesAndShowsTheMainWindowWithTheYearList()
         Query("DROP TABLE IF EXISTS LPIRESULT")
         Query("DROP TABLE IF EXISTS LPBASE")
+        Changed()
         Dim shown As Boolean = RunProgram("", Function(p)
                                                   Dim titles As String = WindowTitles()
                                                   Return titles.Contains("""장기요양 점검표 분석 프로그램""") AndAlso titles.Contains("""" & Date.Now.Year & """")
