@@ -102,6 +102,7 @@ Friend Module Program
                 Return False
             Finally
                 If Not p.HasExited Then p.Kill()
+                p.WaitForExit()
             End Try
         End Using
     End Function
