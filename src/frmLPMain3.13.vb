@@ -156,6 +156,7 @@ Partial Public Class frmLPMain3
         Dim Result As Boolean = True
         ' Every sub button is switched off first, so a button is on only if the current month or
         ' chart has a matching lr_index row.
+        btnSubList.Enabled = False
         btnSub11.Enabled = False
         btnSub12.Enabled = False
         btnSub2.Enabled = False

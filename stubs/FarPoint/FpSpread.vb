@@ -793,6 +793,26 @@ Namespace FarPoint.Win.Spread
                 Return MyBase.ProcessCmdKey(msg, keyData)
             End Function
 
+            ' The same keys when they arrive without ProcessCmdKey (Mono skips it for keys pumped by
+            ' Application.DoEvents).
+            Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+                MyBase.OnKeyDown(e)
+                If e.Handled Then Return
+                Select Case e.KeyData
+                    Case Keys.Enter
+                        _grid.EndEdit(True)
+                    Case Keys.Escape
+                        _grid.EndEdit(False)
+                    Case Keys.Enter Or Keys.Shift, Keys.Enter Or Keys.Control
+                        If Not Multiline Then Return
+                        SelectedText = vbCrLf
+                    Case Else
+                        Return
+                End Select
+                e.Handled = True
+                e.SuppressKeyPress = True
+            End Sub
+
             Protected Overrides Sub OnLostFocus(e As EventArgs)
                 MyBase.OnLostFocus(e)
                 _grid.EndEdit(True)

@@ -44,6 +44,18 @@ Public Class ResultTests
     End Sub
 
     <Fact>
+    Public Sub AMonthWithNoFormRuleLeavesTheFormsListButtonOff()
+        Using form As frmLPMain3 = November()
+            Assert.True(form.btnSubList.Enabled)
+            Query("DELETE FROM LPIRESULT WHERE lr_symd LIKE '202510%' AND lr_index REGEXP '^[A-K]$'")
+            Changed()
+            form.SearchMonthBox.SelectedIndex = 9
+            Assert.False(form.btnSubList.Enabled)
+            Assert.True(form.btnSub994.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheFormsListGroupsEveryRuleAndARowClickShowsItsCommentAndInfo()
         Using form As frmLPMain3 = November()
             form.btnSubList.PerformClick()

@@ -4,13 +4,18 @@ Public Class SetupTests
     <Fact>
     Public Sub SetupShowsTheSettingsAndSaveWritesThemToTheSetupFile()
         modLPInspect.Read_Setup()
-        Using form As New frmSetup
-            Assert.Equal("127.0.0.1", form.sprSetup_Sheet1.Cells(3, 1).Text)
-            Assert.Equal("cs2002", form.sprSetup_Sheet1.Cells(10, 1).Text)
-            form.sprSetup_Sheet1.Cells(14, 1).Text = "192.0.2.7"
-            CallPrivate(form, "btnSave_Click", form.btnSave, EventArgs.Empty)
-        End Using
-        Assert.Equal("192.0.2.7", modLPInspect.IniFile_Read(modLPInspect.SetupFile, "004", "SERVERIP"))
+        Dim before As modLPInspect.rSetup = modLPInspect.Setup
+        Try
+            Using form As New frmSetup
+                Assert.Equal("127.0.0.1", form.sprSetup_Sheet1.Cells(3, 1).Text)
+                Assert.Equal("cs2002", form.sprSetup_Sheet1.Cells(10, 1).Text)
+                form.sprSetup_Sheet1.Cells(15, 1).Text = "tester"
+                CallPrivate(form, "btnSave_Click", form.btnSave, EventArgs.Empty)
+            End Using
+        Finally
+            modLPInspect.Setup = before
+        End Try
+        Assert.Equal("tester", modLPInspect.IniFile_Read(modLPInspect.SetupFile, "004", "SERVERID"))
         Assert.Equal("3108", modLPInspect.IniFile_Read(modLPInspect.SetupFile, "002", "DBPORT"))
         Assert.Equal("csuser", modLPInspect.IniFile_Read(modLPInspect.SetupFile, "003", "ID"))
     End Sub

@@ -14,4 +14,9 @@ Public Class StartTests
         Assert.Equal(Query("SELECT COUNT(*) FROM test.LPBASE").Rows(0)(0), Query("SELECT COUNT(*) FROM LPBASE").Rows(0)(0))
         Assert.Equal(0L, Query("SELECT COUNT(*) FROM LPIRESULT").Rows(0)(0))
     End Sub
+
+    <Fact>
+    Public Sub AServerNamedByItsHostIsReachedByItsAddress()
+        Assert.Equal("127.0.0.1", modLPInspect.ComputerIPSeek("localhost"))
+    End Sub
 End Class
