@@ -6,7 +6,7 @@ rm -f /tmp/jalvenex-tests.summary
 bash stubs/mariadb/start.sh || exit 1
 dotnet build jalveNex.slnx -nologo -v q || exit 1
 out=tests/jalveNex.Tests/bin/Debug/net48
-export LANG=ko_KR.UTF-8 MONO_IOMAP=all SPREAD_PRINT_DIR="$PWD/$out/printout"
+export LANG=ko_KR.UTF-8 MONO_IOMAP=all FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf" SPREAD_PRINT_DIR="$PWD/$out/printout"
 xvfb-run -a mono "$out/xunit.console.exe" "$out/jalveNex.Tests.dll" -noshadow -appdomains denied -parallel none -verbose 2>&1 | tee /tmp/jalvenex-tests.log
 rc=${PIPESTATUS[0]}
 summary=$(grep -E '^=== TEST EXECUTION SUMMARY ===' -A5 /tmp/jalvenex-tests.log | grep -E 'Total: ' | tail -1)

@@ -125,13 +125,15 @@ Friend Module Program
 End Module
 
 ' Acts on each form of the named type that the program shows modally while this lives; a message box is
-' answered and what it said is kept. A failure inside the action closes the form and is thrown by Check.
+' answered and what it said is kept. A failure inside the action, or a form that stays open after it, closes
+' the form and is thrown by Check.
 Friend Class Modal
     Implements IDisposable
     Friend ReadOnly Texts As New List(Of String)
     Private ReadOnly typeName As String
     Private ReadOnly action As Action(Of Form)
     Private ReadOnly timer As New Timer With {.Interval = 100}
+    Private ReadOnly handled As New HashSet(Of Form)
     Private failure As Exception
 
     Friend Sub New(typeName As String, action As Action(Of Form))
@@ -154,6 +156,8 @@ Friend Class Modal
     Private Sub Modal_Tick(sender As Object, e As EventArgs)
         For Each shown As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = typeName AndAlso f.Visible).ToList()
             Try
+                If handled.Contains(shown) Then Throw New Exception(typeName & " stayed open")
+                handled.Add(shown)
                 action(shown)
             Catch ex As Exception
                 failure = ex
