@@ -19,15 +19,20 @@ Friend Module Program
         End Using
         If prepared Then CreateTables() Else Prepare()
         Dim form As New frmLPMain3
-        form.cmbYY1.Text = "2025"
-        form.cmbMM1.Text = "10"
-        form.cmbYY2.Text = "2025"
-        form.cmbMM2.Text = "11"
-        form.cmbJogun.Text = "01 2018년 7차 기준"
-        CallPrivate(form, "cmdSend_Click", form.cmdSend, EventArgs.Empty)
+        Send(form, "10", "11")
         sent = True
         Return form
     End Function
+
+    ' The send page's months of 2025 and its send button.
+    Friend Sub Send(form As frmLPMain3, fromMonth As String, toMonth As String)
+        form.cmbYY1.Text = "2025"
+        form.cmbMM1.Text = fromMonth
+        form.cmbYY2.Text = "2025"
+        form.cmbMM2.Text = toMonth
+        form.cmbJogun.Text = "01 2018년 7차 기준"
+        CallPrivate(form, "cmdSend_Click", form.cmdSend, EventArgs.Empty)
+    End Sub
 
     ' The sent months, sent again only where an earlier test changed them.
     Friend Function SentForm() As frmLPMain3
