@@ -194,45 +194,13 @@ Namespace DevComponents.DotNetBar.Metro
 
     ''' <summary>A status bar that shows its Items in a row.</summary>
     Public Class MetroStatusBar
-        Inherits Control
+        Inherits ItemPanel
 
-        Private ReadOnly _items As SubItemsCollection
-        Private ReadOnly _layout As ItemLayout
-
-        Public Sub New()
-            _items = New SubItemsCollection(Me)
-            _layout = New ItemLayout(_items)
-            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
-        End Sub
-
-        Public ReadOnly Property BackgroundStyle As New ElementStyle()
-        Public Property ContainerControlProcessDialogKey As Boolean
-        Public Property DragDropSupport As Boolean
-        Public Property LicenseKey As String = ""
-
-        Public ReadOnly Property Items As SubItemsCollection
+        Friend Overrides ReadOnly Property TopSpacing As Integer
             Get
-                Return _items
+                Return 8
             End Get
         End Property
-
-        Private Sub ArrangeItems()
-            _layout.Arrange(New Rectangle(4, 0, Math.Max(0, Width - 8), Height), False, 8, Me)
-        End Sub
-
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            ArrangeItems()
-            _layout.Paint(e.Graphics, Me)
-        End Sub
-
-        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
-            MyBase.OnMouseClick(e)
-            If e.Button <> MouseButtons.Left Then Return
-            ArrangeItems()
-            _layout.ClickAt(e.Location, Me)
-        End Sub
     End Class
 
     ''' <summary>A tab item of the shell; Panel is its page.</summary>
