@@ -81,55 +81,47 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
-    Public Class Rows
+    ''' <summary>The rows or columns of one part of a sheet, each made on first use and then kept.</summary>
+    Public MustInherit Class AxisCollection(Of T As Class)
         Friend ReadOnly Sheet As SheetView
         Friend ReadOnly Kind As AxisKind
-        Private ReadOnly _default As Row
-        Private ReadOnly _map As New Dictionary(Of Integer, Row)
+        Private ReadOnly _default As T
+        Private ReadOnly _map As New Dictionary(Of Integer, T)
 
         Friend Sub New(sheet As SheetView, kind As AxisKind)
             Me.Sheet = sheet
             Me.Kind = kind
-            _default = New Row(Me, -1)
+            _default = Create(-1)
         End Sub
 
-        Public ReadOnly Property [Default] As Row
+        Friend MustOverride Function Create(index As Integer) As T
+
+        Public ReadOnly Property [Default] As T
             Get
                 Return _default
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(index As Integer) As Row
+        Default Public ReadOnly Property Item(index As Integer) As T
             Get
                 Return [Get](index)
             End Get
         End Property
 
-        Public Function [Get](index As Integer) As Row
+        Public Function [Get](index As Integer) As T
             If index < 0 Then Throw New ArgumentOutOfRangeException(NameOf(index))
-            Dim r As Row = Nothing
-            If Not _map.TryGetValue(index, r) Then
-                r = New Row(Me, index)
-                _map(index) = r
+            Dim x As T = Nothing
+            If Not _map.TryGetValue(index, x) Then
+                x = Create(index)
+                _map(index) = x
             End If
-            Return r
+            Return x
         End Function
 
-        Friend Function Find(index As Integer) As Row
-            Dim r As Row = Nothing
-            _map.TryGetValue(index, r)
-            Return r
-        End Function
-
-        Friend Function HeightOf(index As Integer) As Single
-            Dim r As Row = Find(index)
-            If r Is Nothing Then Return _default.Height
-            Return r.Height
-        End Function
-
-        Friend Function IsVisible(index As Integer) As Boolean
-            Dim r As Row = Find(index)
-            Return r Is Nothing OrElse r.Visible
+        Friend Function Find(index As Integer) As T
+            Dim x As T = Nothing
+            _map.TryGetValue(index, x)
+            Return x
         End Function
 
         Friend Sub Trim(count As Integer)
@@ -138,7 +130,7 @@ Namespace FarPoint.Win.Spread
             Next
         End Sub
 
-        Friend ReadOnly Property All As ICollection(Of Row)
+        Friend ReadOnly Property All As ICollection(Of T)
             Get
                 Return _map.Values
             End Get
@@ -147,6 +139,29 @@ Namespace FarPoint.Win.Spread
         Friend Sub Changed()
             If Sheet IsNot Nothing Then Sheet.NotifyChanged()
         End Sub
+    End Class
+
+    Public Class Rows
+        Inherits AxisCollection(Of Row)
+
+        Friend Sub New(sheet As SheetView, kind As AxisKind)
+            MyBase.New(sheet, kind)
+        End Sub
+
+        Friend Overrides Function Create(index As Integer) As Row
+            Return New Row(Me, index)
+        End Function
+
+        Friend Function HeightOf(index As Integer) As Single
+            Dim r As Row = Find(index)
+            If r Is Nothing Then Return [Default].Height
+            Return r.Height
+        End Function
+
+        Friend Function IsVisible(index As Integer) As Boolean
+            Dim r As Row = Find(index)
+            Return r Is Nothing OrElse r.Visible
+        End Function
     End Class
 
     Public Class Column
@@ -246,48 +261,19 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Public Class Columns
-        Friend ReadOnly Sheet As SheetView
-        Friend ReadOnly Kind As AxisKind
-        Private ReadOnly _default As Column
-        Private ReadOnly _map As New Dictionary(Of Integer, Column)
+        Inherits AxisCollection(Of Column)
 
         Friend Sub New(sheet As SheetView, kind As AxisKind)
-            Me.Sheet = sheet
-            Me.Kind = kind
-            _default = New Column(Me, -1)
+            MyBase.New(sheet, kind)
         End Sub
 
-        Public ReadOnly Property [Default] As Column
-            Get
-                Return _default
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As Column
-            Get
-                Return [Get](index)
-            End Get
-        End Property
-
-        Public Function [Get](index As Integer) As Column
-            If index < 0 Then Throw New ArgumentOutOfRangeException(NameOf(index))
-            Dim c As Column = Nothing
-            If Not _map.TryGetValue(index, c) Then
-                c = New Column(Me, index)
-                _map(index) = c
-            End If
-            Return c
-        End Function
-
-        Friend Function Find(index As Integer) As Column
-            Dim c As Column = Nothing
-            _map.TryGetValue(index, c)
-            Return c
+        Friend Overrides Function Create(index As Integer) As Column
+            Return New Column(Me, index)
         End Function
 
         Friend Function WidthOf(index As Integer) As Single
             Dim c As Column = Find(index)
-            If c Is Nothing Then Return _default.Width
+            If c Is Nothing Then Return [Default].Width
             Return c.Width
         End Function
 
@@ -295,16 +281,6 @@ Namespace FarPoint.Win.Spread
             Dim c As Column = Find(index)
             Return c Is Nothing OrElse c.Visible
         End Function
-
-        Friend Sub Trim(count As Integer)
-            For Each k As Integer In _map.Keys.Where(Function(i) i >= count).ToList()
-                _map.Remove(k)
-            Next
-        End Sub
-
-        Friend Sub Changed()
-            If Sheet IsNot Nothing Then Sheet.NotifyChanged()
-        End Sub
     End Class
 
     Public Class ColumnHeader
