@@ -1573,7 +1573,7 @@ Module modLPInspect
 
         SqlStr = " DELETE FROM LPISK2 "
         SqlStr = SqlStr & " WHERE lk_chart = '" & chartValue & "' "
-        SqlStr = SqlStr & " AND lk_symd = '" & symdValue & "' "
+        SqlStr = SqlStr & " AND lk_symd = '" & Microsoft.VisualBasic.Left(symdValue, 6) & "' "
 
         My_EXECUTE(LocalDbConnection, SqlStr, Setup.OcsDatabaseName)
 

@@ -48,6 +48,10 @@ Public Class OcsStartTests
                 Assert.Equal(0, Query("SELECT * FROM LPIRESULT WHERE lr_chart = '10000004' AND lr_index = 'E'").Rows.Count)
                 Assert.False(Enumerable.Range(0, sheet.RowCount).Any(Function(r) sheet.Cells(r, 1).Text = "E"))
                 Assert.True(Enumerable.Range(0, sheet.RowCount).Any(Function(r) sheet.Cells(r, 1).Text = "F"))
+                ' A form closed while its analysis is running (R) is marked done again.
+                Query("UPDATE LPILIST SET ll_status2 = 'R' WHERE ll_chart = '10000004' AND ll_symd = '20251110'")
+                form.Close()
+                Assert.Equal("OK", Query("SELECT ll_status2 FROM LPILIST WHERE ll_chart = '10000004' AND ll_symd = '20251110'").Rows(0)(0))
             End Using
         Finally
             Ended()
@@ -97,7 +101,7 @@ Public Class OcsStartTests
         For Each table As String In {"LPILIST WHERE ll_chart = '10000004' AND ll_symd = '20251110'",
                                      "LPIRESULT WHERE lr_chart = '10000004' AND lr_symd = '20251110'",
                                      "LPIGOOD2 WHERE lg_chart = '10000004' AND lg_symd = '20251110'",
-                                     "LPISK2 WHERE lk_chart = '10000004' AND lk_symd = '20251110'"}
+                                     "LPISK2 WHERE lk_chart = '10000004' AND lk_symd = '202511'"}
             Assert.Equal(0, Query("SELECT * FROM " & table).Rows.Count)
         Next
         ' The month of the others stays.

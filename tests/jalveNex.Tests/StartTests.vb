@@ -2,13 +2,13 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub StartCreatesTheTablesCopiesTheRulesAndShowsTheMainWindowWithTheYearList()
+    Public Sub StartCreatesTheTablesCopiesTheRulesAndShowsTheMainWindowWithTheYearAndMonthLists()
         Query("DROP TABLE IF EXISTS LPIRESULT")
         Query("DROP TABLE IF EXISTS LPBASE")
         Changed()
         Dim shown As Boolean = RunProgram("", Function(p)
                                                   Dim titles As String = WindowTitles()
-                                                  Return titles.Contains("""장기요양 점검표 분석 프로그램""") AndAlso titles.Contains("""" & Date.Now.Year & """")
+                                                  Return titles.Contains("""장기요양 점검표 분석 프로그램""") AndAlso titles.Contains("""" & Date.Now.Year & """") AndAlso titles.Contains("""" & Date.Now.ToString("MM") & """")
                                               End Function, 90)
         Assert.True(shown)
         Assert.Equal(Query("SELECT COUNT(*) FROM test.LPBASE").Rows(0)(0), Query("SELECT COUNT(*) FROM LPBASE").Rows(0)(0))
