@@ -212,9 +212,8 @@ Partial Public Class frmDetail
     ''' </summary>
     Private Sub PatientIxmetro()
         Dim SQL As String = ""
-        Dim dtR As New DataTable
+        Dim dtR As DataTable
         Dim cmd As New MySqlCommand
-        Dim adp As New MySqlDataAdapter
 
         patientR = New modLPInspect.ListRecord
 
@@ -222,15 +221,10 @@ Partial Public Class frmDetail
         SQL = SQL & " WHERE ll_chart = @chart "
         SQL = SQL & " AND ll_symd = @symd "
 
-        If UCase(modLPInspect.LocalDbConnection.Database) <> UCase(modLPInspect.Setup.OcsDatabaseName) Then
-            modLPInspect.LocalDbConnection.ChangeDatabase(modLPInspect.Setup.OcsDatabaseName)
-        End If
-        cmd.Connection = modLPInspect.LocalDbConnection
         cmd.CommandText = SQL
         cmd.Parameters.AddWithValue("@chart", _Chart & "")
         cmd.Parameters.AddWithValue("@symd", _Symd & "")
-        adp.SelectCommand = cmd
-        adp.Fill(dtR)
+        dtR = My_SELECT(modLPInspect.LocalDbConnection, cmd, modLPInspect.Setup.OcsDatabaseName)
 
         If dtR.Rows.Count > 0 Then
             Dim dR As DataRow = dtR.Rows(0)

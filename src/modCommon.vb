@@ -202,8 +202,12 @@ Module modCommon
     ''' MYSQL SELECT 및 DATATABLE리턴
     ''' </summary>
     Public Function My_SELECT(ByVal tCon As MySqlConnection, ByVal SQuery As String, Optional ByVal DBNm As String = "") As DataTable
+        Return My_SELECT(tCon, New MySqlCommand(SQuery), DBNm)
+    End Function
+
+    ''' <summary>My_SELECT for a command that carries its own parameters.</summary>
+    Public Function My_SELECT(ByVal tCon As MySqlConnection, ByVal cmd As MySqlCommand, ByVal DBNm As String) As DataTable
         Dim adp As New MySqlDataAdapter
-        Dim cmd As New MySqlCommand
         ' 300 seconds replaces the driver's 30-second default, so long selects are not cut off.
         cmd.CommandTimeout = 300
         Dim dt As New DataTable
@@ -211,7 +215,6 @@ Module modCommon
         If UCase(tCon.Database) <> UCase(DBNm) Then
             tCon.ChangeDatabase(DBNm)
         End If
-        cmd.CommandText = SQuery
         adp.SelectCommand = cmd
         adp.Fill(dt)
         Return dt
