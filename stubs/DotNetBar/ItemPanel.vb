@@ -55,10 +55,15 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Private Sub ArrangeItems()
+        ''' <summary>Where the items are laid out: the client area less ItemInset.</summary>
+        Friend Overridable Function ItemArea() As Rectangle
             Dim r = ClientRectangle
             r.Inflate(-ItemInset, -ItemInset)
-            _layout.Arrange(r, _orientation = eOrientation.Vertical, TopSpacing, Me)
+            Return r
+        End Function
+
+        Private Sub ArrangeItems()
+            _layout.Arrange(ItemArea(), _orientation = eOrientation.Vertical, TopSpacing, Me)
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)

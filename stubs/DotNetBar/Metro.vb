@@ -129,19 +129,8 @@ Namespace DevComponents.DotNetBar.Metro
 
     ''' <summary>The caption bar at the top of a form: shows the form's title and then its Items.</summary>
     Public Class MetroShell
-        Inherits Control
+        Inherits ItemPanel
 
-        Private ReadOnly _items As SubItemsCollection
-        Private ReadOnly _layout As ItemLayout
-
-        Public Sub New()
-            _items = New SubItemsCollection(Me)
-            _layout = New ItemLayout(_items)
-            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
-        End Sub
-
-        Public ReadOnly Property BackgroundStyle As New ElementStyle()
         Public Property CaptionFont As Font
         Public Property CaptionHeight As Integer
         Public Property CaptionVisible As Boolean
@@ -152,12 +141,6 @@ Namespace DevComponents.DotNetBar.Metro
         Public Property ShowIcon As Boolean = True
         Public ReadOnly Property SystemText As New SystemCaptionItemText()
         Public Property TabStripFont As Font
-
-        Public ReadOnly Property Items As SubItemsCollection
-            Get
-                Return _items
-            End Get
-        End Property
 
         Private Function CaptionText() As String
             Dim f = FindForm()
@@ -170,25 +153,17 @@ Namespace DevComponents.DotNetBar.Metro
             Return TextRenderer.MeasureText(t, cf).Width + 16
         End Function
 
-        Private Sub ArrangeItems()
+        ''' <summary>The items stand in a row after the caption.</summary>
+        Friend Overrides Function ItemArea() As Rectangle
             Dim x = 4 + CaptionWidth(If(CaptionFont, Font))
-            _layout.Arrange(New Rectangle(x, 2, Math.Max(0, Width - x - 4), Math.Max(0, Height - 4)), False, 2, Me)
-        End Sub
+            Return New Rectangle(x, 2, Math.Max(0, Width - x - 4), Math.Max(0, Height - 4))
+        End Function
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
             Dim cf = If(CaptionFont, Font)
             ItemLayout.DrawText(e.Graphics, CaptionText(), cf, New Rectangle(8, 0, CaptionWidth(cf), Height), ForeColor,
                                 TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
-            ArrangeItems()
-            _layout.Paint(e.Graphics, Me)
-        End Sub
-
-        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
-            MyBase.OnMouseClick(e)
-            If e.Button <> MouseButtons.Left Then Return
-            ArrangeItems()
-            _layout.ClickAt(e.Location, Me)
+            MyBase.OnPaint(e)
         End Sub
     End Class
 
