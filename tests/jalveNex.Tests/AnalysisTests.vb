@@ -63,12 +63,7 @@ Public Class AnalysisTests
             Query("UPDATE ltcdrglist SET ldl_dc = '1' WHERE ldl_auto = 13")
             Changed()
             Send(form, "11", "11")
-            For Each table As String In {"LPILIST WHERE ll_chart = '10000005' AND ll_symd = '20251110'",
-                                         "LPIRESULT WHERE lr_chart = '10000005' AND lr_symd = '20251110'",
-                                         "LPIGOOD2 WHERE lg_chart = '10000005' AND lg_symd = '20251110'",
-                                         "LPISK2 WHERE lk_chart = '10000005' AND lk_symd LIKE '202511%'"}
-                Assert.Equal(0, Query("SELECT * FROM " & table).Rows.Count)
-            Next
+            Assert.Equal(0L, AssessmentRows("10000005", "20251110"))
             Assert.NotNull(Result("4", "05", "10000005", "20251010"))
         End Using
     End Sub

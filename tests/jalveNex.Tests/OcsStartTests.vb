@@ -98,12 +98,7 @@ Public Class OcsStartTests
         Dim ended As Boolean = RunProgram("D 12 10000004 20251110 tester x path 0 20250920", Function(p) p.HasExited, 90)
         Changed()
         Assert.True(ended)
-        For Each table As String In {"LPILIST WHERE ll_chart = '10000004' AND ll_symd = '20251110'",
-                                     "LPIRESULT WHERE lr_chart = '10000004' AND lr_symd = '20251110'",
-                                     "LPIGOOD2 WHERE lg_chart = '10000004' AND lg_symd = '20251110'",
-                                     "LPISK2 WHERE lk_chart = '10000004' AND lk_symd = '202511'"}
-            Assert.Equal(0, Query("SELECT * FROM " & table).Rows.Count)
-        Next
+        Assert.Equal(0L, AssessmentRows("10000004", "20251110"))
         ' The month of the others stays.
         Assert.Equal(1, Query("SELECT * FROM LPILIST WHERE ll_chart = '10000005' AND ll_symd = '20251110'").Rows.Count)
         Assert.NotEqual(0, Query("SELECT * FROM LPIRESULT WHERE lr_chart = '10000005' AND lr_symd = '20251110'").Rows.Count)

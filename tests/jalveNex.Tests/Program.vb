@@ -94,6 +94,14 @@ Friend Module Program
         End Using
     End Function
 
+    ' The rows that DeleteList removes for one assessment: its LPILIST, LPIRESULT and LPIGOOD2 rows and its month's LPISK2 rows.
+    Friend Function AssessmentRows(chart As String, symd As String) As Long
+        Return CLng(Query("SELECT (SELECT COUNT(*) FROM LPILIST WHERE ll_chart = @p0 AND ll_symd = @p1) + " &
+                          "(SELECT COUNT(*) FROM LPIRESULT WHERE lr_chart = @p0 AND lr_symd = @p1) + " &
+                          "(SELECT COUNT(*) FROM LPIGOOD2 WHERE lg_chart = @p0 AND lg_symd = @p1) + " &
+                          "(SELECT COUNT(*) FROM LPISK2 WHERE lk_chart = @p0 AND lk_symd = LEFT(@p1, 6))", chart, symd).Rows(0)(0))
+    End Function
+
     ' Runs jalveNex.exe with the given arguments, hands the running process to check, then ends it.
     Friend Function RunProgram(arguments As String, check As Func(Of Process, Boolean), seconds As Integer) As Boolean
         Dim info As New ProcessStartInfo("mono", """" & ExePath & """ " & arguments) With {.UseShellExecute = False, .WorkingDirectory = Folder}
