@@ -91,9 +91,15 @@ if [ ! -d "$DIR/data/mysql" ]; then
     fi
 fi
 
+# The pid file may be left from another machine or boot, its pid now another process: only a mariadbd
+# started with this folder's my.cnf counts.
+ours() {
+    [ -f "$PIDFILE" ] && tr '\0' ' ' 2>/dev/null <"/proc/$(cat "$PIDFILE")/cmdline" | grep -qF -- "--defaults-file=$CNF"
+}
+
 # 2. Start the server unless it already answers.
 if ! alive; then
-    if [ -f "$PIDFILE" ] && kill -0 "$(cat "$PIDFILE")" 2>/dev/null; then
+    if ours; then
         echo "start.sh: a server (pid $(cat "$PIDFILE")) holds $DIR but does not answer; run stop.sh" >&2
         exit 1
     fi

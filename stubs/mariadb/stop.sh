@@ -25,16 +25,21 @@ answers() {
     [ -S "$SOCK" ] && mariadb-admin --no-defaults --socket="$SOCK" -uroot --connect-timeout=2 ping >/dev/null 2>&1
 }
 
+# A pid counts only if it is a mariadbd started with this folder's my.cnf (a pid file may be stale).
+ours() {
+    [ -n "$1" ] && tr '\0' ' ' 2>/dev/null <"/proc/$1/cmdline" | grep -qF -- "--defaults-file=$DIR/my.cnf"
+}
+
 pid=""
 if [ -f "$PIDFILE" ]; then
     pid=$(cat "$PIDFILE")
-    kill -0 "$pid" 2>/dev/null || pid=""
+    ours "$pid" || pid=""
 fi
 
 if [ -z "$pid" ] && answers; then
     # Pid file lost: take the pid of the process listening on our port, if it is our server.
     cand=$(ss -ltnpH "sport = :3108" 2>/dev/null | grep -o 'pid=[0-9]*' | head -n 1 | cut -d= -f2)
-    if [ -n "$cand" ] && tr '\0' ' ' <"/proc/$cand/cmdline" 2>/dev/null | grep -qF -- "--defaults-file=$DIR/my.cnf"; then
+    if ours "$cand"; then
         pid=$cand
     fi
 fi
