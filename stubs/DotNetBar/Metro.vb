@@ -3,9 +3,22 @@
 
 Namespace DevComponents.DotNetBar.Metro
 
-    ''' <summary>The forms' base: a plain WinForms form.</summary>
+    ''' <summary>The forms' base: a WinForms form without a frame of its own; its MetroShell is its caption.</summary>
     Public Class MetroAppForm
         Inherits Form
+
+        Public Sub New()
+            FormBorderStyle = FormBorderStyle.None
+        End Sub
+
+        ''' <summary>Without the dialog frame (WS_EX_DLGMODALFRAME) that Mono gives a form whose ShowIcon is False.</summary>
+        Protected Overrides ReadOnly Property CreateParams As CreateParams
+            Get
+                Dim cp = MyBase.CreateParams
+                cp.ExStyle = cp.ExStyle And Not &H1
+                Return cp
+            End Get
+        End Property
     End Class
 
     ''' <summary>Tiles: items drawn as coloured blocks with their TitleText.</summary>
@@ -127,9 +140,12 @@ Namespace DevComponents.DotNetBar.Metro
         Public Property QatRemoveItemText As String = ""
     End Class
 
-    ''' <summary>The caption bar at the top of a form: shows the form's title and then its Items.</summary>
+    ''' <summary>The caption bar at the top of a form: shows the form's title, then its Items, and at its right end
+    ''' the close button of its form.</summary>
     Public Class MetroShell
         Inherits ItemPanel
+
+        Private Const CloseSize As Integer = 30
 
         Public Property CaptionFont As Font
         Public Property CaptionHeight As Integer
@@ -156,14 +172,33 @@ Namespace DevComponents.DotNetBar.Metro
         ''' <summary>The items stand in a row after the caption.</summary>
         Friend Overrides Function ItemArea() As Rectangle
             Dim x = 4 + CaptionWidth(If(CaptionFont, Font))
-            Return New Rectangle(x, 2, Math.Max(0, Width - x - 4), Math.Max(0, Height - 4))
+            Return New Rectangle(x, 2, Math.Max(0, Width - x - 4 - CloseSize), Math.Max(0, Height - 4))
+        End Function
+
+        Private Function CloseBounds() As Rectangle
+            Return New Rectangle(Width - CloseSize, 0, CloseSize, Math.Min(Height, CloseSize))
         End Function
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim cf = If(CaptionFont, Font)
             ItemLayout.DrawText(e.Graphics, CaptionText(), cf, New Rectangle(8, 0, CaptionWidth(cf), Height), ForeColor,
                                 TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
+            Dim r = CloseBounds()
+            r.Inflate(-10, -10)
+            Using p As New Pen(ForeColor, 2)
+                e.Graphics.DrawLine(p, r.Left, r.Top, r.Right, r.Bottom)
+                e.Graphics.DrawLine(p, r.Left, r.Bottom, r.Right, r.Top)
+            End Using
             MyBase.OnPaint(e)
+        End Sub
+
+        ''' <summary>A click on the close button closes the form (its FormClosing runs).</summary>
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            If e.Button = MouseButtons.Left AndAlso CloseBounds().Contains(e.Location) Then
+                FindForm()?.Close()
+                Return
+            End If
+            MyBase.OnMouseClick(e)
         End Sub
     End Class
 
