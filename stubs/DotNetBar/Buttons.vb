@@ -3,11 +3,12 @@
 
 Namespace DevComponents.DotNetBar
 
-    ''' <summary>A WinForms button. TextColor, when given, is the text colour.</summary>
+    ''' <summary>A WinForms button that draws its Text centred on its colour. TextColor, when given, is the text colour.</summary>
     Public Class ButtonX
         Inherits Button
 
         Private _textColor As Color = Color.Empty
+        Private _basePainting As Boolean
 
         Public Property ColorTable As eButtonColor
         Public Property Style As eDotNetBarStyle
@@ -23,6 +24,28 @@ Namespace DevComponents.DotNetBar
                 If Not value.IsEmpty Then ForeColor = value
             End Set
         End Property
+
+        ''' <summary>Empty while the base paints: Mono's Button leaves out a text that is taller than the button
+        ''' less its border (pnlGood's small buttons), so OnPaint draws it on the whole button.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return If(_basePainting, "", MyBase.Text)
+            End Get
+            Set(value As String)
+                MyBase.Text = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            _basePainting = True
+            Try
+                MyBase.OnPaint(e)
+            Finally
+                _basePainting = False
+            End Try
+            ItemLayout.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                ItemLayout.AlignFlags(TextAlign) Or TextFormatFlags.WordBreak)
+        End Sub
     End Class
 
     ''' <summary>A WinForms label (text centred vertically) that accepts a transparent BackColor.</summary>
