@@ -64,8 +64,13 @@ Partial Public Class frmDetail
                     Case 3
                         GroupPanelH3.Left = 5
                         GroupPanelH3.Visible = True
+                        GroupPanelH3.Dock = DockStyle.Top
+                        myHeight = myHeight + GroupPanelH3.Height
 
+                        GroupPanelK.Left = 5
                         GroupPanelK.Visible = True
+                        GroupPanelK.Dock = DockStyle.Top
+                        myHeight = myHeight + GroupPanelK.Height
                 End Select
             Case "C"
                 Select Case Val(LprIndex2)
