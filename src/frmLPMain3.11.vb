@@ -361,7 +361,7 @@ Partial Public Class frmLPMain3
                             Case 3
                                 rtnTab = TabItem993
                             Case 4
-                                rtnTab = TabItem996
+                                rtnTab = TabItem994
                             Case 5
                                 rtnTab = TabItem995
                             Case 6
