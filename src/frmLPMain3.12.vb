@@ -17,7 +17,7 @@ Partial Public Class frmLPMain3
         Dim tSuname As String = ""
         Dim tSymd As String = ""
 
-        Dim fDetail As New frmDetail
+        Dim fDetail As frmDetail
 
         ' With an empty OcsMode the list is view-only and double-clicks do nothing.
         If OcsMode = "" Then Return
@@ -32,6 +32,7 @@ Partial Public Class frmLPMain3
         ' Val then "00" pads to two digits: "3" becomes "03", "12" stays "12", and non-numeric
         ' text becomes "00".
         tIx2 = Format(Val(sprList2.ActiveSheet.GetText(e.Row, 2)), "00")
+        fDetail = New frmDetail
         With fDetail
             .LprIndex1 = tIx1
             .LprIndex2 = tIx2
@@ -43,6 +44,7 @@ Partial Public Class frmLPMain3
             ' the detail form changed.
             .ShowDialog()
         End With
+        fDetail.Dispose()
 
         ResultBtn = 1
         ' The row count checked next depends on this reload through the search handler.
@@ -431,6 +433,7 @@ Partial Public Class frmLPMain3
 
             If dt.Rows.Count > 0 Then
 
+                sprGoodSub.Sheets(2).RowCount = 0
                 For Each dr As DataRow In dt.Rows
                     With sprGoodSub.Sheets(2)
                         .RowCount += 1
