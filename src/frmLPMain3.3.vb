@@ -14,8 +14,8 @@ Partial Public Class frmLPMain3
 
     ''' <summary>
     ''' Copies one month of assessment rows, optionally for one chart, into LPILIST and runs the
-    ''' follow-up inserts for each copied row. It returns False only when the count query gives back
-    ''' no rows.
+    ''' follow-up inserts for each copied row. It returns False only when the count query finds
+    ''' no rows for the month.
     ''' </summary>
     Private Function Ixnenex_Send(ByVal Ym As String, Optional ByVal Chart As String = "") As Boolean
         Dim SQL As String = ""
@@ -37,7 +37,7 @@ Partial Public Class frmLPMain3
 
         dt = My_SELECT(OcsDbConnection, SQL, Setup.OcsDatabaseName)
 
-        If dt.Rows.Count = 0 Then
+        If dt.Rows.Count = 0 OrElse CDbl(dt.Rows(0).Item("cnt")) = 0 Then
             dt = Nothing
             MsgBox("해당월의 평가표가 존재하지 않습니다.")
             Ixnenex_Send = False
