@@ -274,7 +274,7 @@ Partial Public Class frmLPMain3
                 ' Only d9 values 0 to 3 take a skok branch. skok = 1 picks the first group of each
                 ' pair.
                 Case 0, 1, 2, 3
-                    If dR("ll_d9") < dR("ll_d9") Then
+                    If dR("ll_d9") < PrevdT.Rows(0)("ll_d9") Then
                         '호전인 경우
                         If skok = 1 Then
                             '수검값이 호전
@@ -370,9 +370,9 @@ Partial Public Class frmLPMain3
         strSQL = " SELECT * FROM LPISK2 "
         strSQL = strSQL & " WHERE lk_chart = '" & MySqlHelper.EscapeString(If(Chart, "")) & "' "
         strSQL = strSQL & " AND lk_symd = '" & MySqlHelper.EscapeString(Microsoft.VisualBasic.Left(Ymd, 6)) & "' "
-        ' The bounds compare as strings, so E123 matches, while the three-character E10 sorts
-        ' before E100 and does not.
-        strSQL = strSQL & " AND lk_skcode >='E100' AND lk_skcode <= 'E149'"
+        ' The bounds compare as strings, so E123 matches, and the three-character E10 matches
+        ' as well.
+        strSQL = strSQL & " AND lk_skcode >='E10' AND lk_skcode <= 'E149'"
         dT = My_SELECT(LocalDbConnection, strSQL, Setup.OcsDatabaseName)
         If dT.Rows.Count > 0 Then
             r = 1
@@ -490,7 +490,7 @@ Partial Public Class frmLPMain3
 
         If dR("ll_gubun") = "1" Then
             Return 10
-        ElseIf PrevdT Is Nothing Then
+        ElseIf PrevdT Is Nothing OrElse PrevdT.Rows.Count = 0 Then
             Return 10
         End If
 
