@@ -170,6 +170,8 @@ Partial Public Class frmLPMain3
         ' A loss of 5% or more returns True without the second query. MinusValue stays 0 when
         ' PrevWeight05 could not compute a loss, so that case also runs the query.
         If MinusValue < 0.05 Then
+            Prevdate = CDate(Microsoft.VisualBasic.Format(Val(dRR.Item("ll_symd")), "0000-00-00"))
+            Prevdate = Prevdate.AddMonths(-1)
             SQL = "SELECT * FROM LPILIST "
             SQL = SQL & " WHERE  " & "ll_chart = '" & MySqlHelper.EscapeString(dRR.Item("ll_chart") & "") & "' "
             SQL = SQL & " AND " & "ll_ibymd = '" & MySqlHelper.EscapeString(dRR.Item("ll_ibymd") & "") & "' "
@@ -181,7 +183,7 @@ Partial Public Class frmLPMain3
             If PrevdTdT.Rows.Count > 0 Then
                 For Each dRR1 As DataRow In PrevdTdT.Rows
                     If dRR1.Item("ll_h21_a") = 1 And Not (dRR1.Item("ll_h21_b1") & "" = "") And Not (dRR1.Item("ll_h21_b2") & "" = "") Then
-                        MinusValue10 = Math.Round((Val(dRR1.Item("ll_h21_b1")) - Val(dRR.Item("ll_h21_b1"))) / Val(dRR1.Item("ll_h21_b1")))
+                        MinusValue10 = Math.Round((Val(dRR1.Item("ll_h21_b1")) - Val(dRR.Item("ll_h21_b1"))) / Val(dRR1.Item("ll_h21_b1")), 3)
                         If MinusValue10 >= 0.1 Then
                             PrevT = "10%"
                             PrevY = dRR1.Item("ll_h21_b2") & ""
