@@ -201,6 +201,8 @@ Partial Public Class frmLPMain3
 
     End Sub
 
+    Private _subHandlersAdded As Boolean = False
+
     Private Sub mtiResult_Click(sender As Object, e As EventArgs) Handles mtiResult.Click
         Dim i As Integer
         Dim CurDate As String = Date.Now.ToString("yyyyMMdd")
@@ -220,6 +222,7 @@ Partial Public Class frmLPMain3
         Next
         SearchYearBox.Text = sToYY
 
+        SearchMonthBox.Items.Clear()
         For i = 1 To 12
             SearchMonthBox.Items.Add(i)
         Next
@@ -231,18 +234,21 @@ Partial Public Class frmLPMain3
 
         Call ButtonVisible()
 
-        AddHandler btnSubList.Click, AddressOf btnSub_Click
-        AddHandler btnSub11.Click, AddressOf btnSub_Click
-        AddHandler btnSub12.Click, AddressOf btnSub_Click
-        AddHandler btnSub2.Click, AddressOf btnSub_Click
-        AddHandler btnSub991.Click, AddressOf btnSub_Click
-        AddHandler btnSub992.Click, AddressOf btnSub_Click
-        AddHandler btnSub993.Click, AddressOf btnSub_Click
-        AddHandler btnSub994.Click, AddressOf btnSub_Click
-        AddHandler btnSub995.Click, AddressOf btnSub_Click
-        AddHandler btnSub996.Click, AddressOf btnSub_Click
-        AddHandler btnSubGrade3.Click, AddressOf btnSub_Click
-        AddHandler btnsubGrade4.Click, AddressOf btnSub_Click
+        If Not _subHandlersAdded Then
+            AddHandler btnSubList.Click, AddressOf btnSub_Click
+            AddHandler btnSub11.Click, AddressOf btnSub_Click
+            AddHandler btnSub12.Click, AddressOf btnSub_Click
+            AddHandler btnSub2.Click, AddressOf btnSub_Click
+            AddHandler btnSub991.Click, AddressOf btnSub_Click
+            AddHandler btnSub992.Click, AddressOf btnSub_Click
+            AddHandler btnSub993.Click, AddressOf btnSub_Click
+            AddHandler btnSub994.Click, AddressOf btnSub_Click
+            AddHandler btnSub995.Click, AddressOf btnSub_Click
+            AddHandler btnSub996.Click, AddressOf btnSub_Click
+            AddHandler btnSubGrade3.Click, AddressOf btnSub_Click
+            AddHandler btnsubGrade4.Click, AddressOf btnSub_Click
+            _subHandlersAdded = True
+        End If
 
         ' And evaluates both sides, so ButtonVisible runs again here. In mode "I", if nothing is
         ' flagged, the application exits.
@@ -333,12 +339,13 @@ Partial Public Class frmLPMain3
 
                                 .Cells(j + 1, 0, j + 1, .ColumnCount - 1).HorizontalAlignment = CellHorizontalAlignment.Center
                                 .Cells(j, 0, j + 1, .ColumnCount - 1).VerticalAlignment = CellVerticalAlignment.Center
-                                .Cells(j, 0, j + 1, .ColumnCount - 1).StyleName = "TitleStyle "
+                                .Cells(j, 0, j + 1, .ColumnCount - 1).StyleName = "TitleColor"
                                 sprList2.Refresh()
                                 j = j + 2
 
                                 .RowCount = j + 1
                                 i = 1
+                                tempKey = Trim(row1.Item("lr_index")) & Trim(row1.Item("lr_index2"))
                             End If
 
                             .Cells(j, 0).Value = i
