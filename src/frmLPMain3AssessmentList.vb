@@ -146,7 +146,7 @@ Partial Public Class frmLPMain3
                     RowHeightFit(sprList2, SprRow)
 
                     ' Stores this row's group key for the next row's comparison.
-                    If Ix1 = "C" And Trim(dRow("lr_index2")) <> "09" Then
+                    If Ix1 = "C" And Val(dRow("lr_index2")) < 8 Then
                         oldCol1 = Trim(dRow("lr_index"))
                     Else
                         oldCol1 = Trim(dRow("lr_index")) & Trim(dRow("lr_index2"))
