@@ -190,8 +190,8 @@ Module modCommon
     Public Sub My_EXECUTE(ByVal tCon As MySqlConnection, ByVal SQuery As String, Optional ByVal DBNm As String = "")
         Dim cmd As New MySqlCommand
         cmd.Connection = tCon
-        ' The database is switched only when the names differ, ignoring case.
-        If UCase(tCon.Database) <> UCase(DBNm) Then
+        ' The database is switched only when a name is given and the names differ, ignoring case.
+        If DBNm <> "" AndAlso UCase(tCon.Database) <> UCase(DBNm) Then
             tCon.ChangeDatabase(DBNm)
         End If
         cmd.CommandText = SQuery
@@ -212,7 +212,7 @@ Module modCommon
         cmd.CommandTimeout = 300
         Dim dt As New DataTable
         cmd.Connection = tCon
-        If UCase(tCon.Database) <> UCase(DBNm) Then
+        If DBNm <> "" AndAlso UCase(tCon.Database) <> UCase(DBNm) Then
             tCon.ChangeDatabase(DBNm)
         End If
         adp.SelectCommand = cmd
