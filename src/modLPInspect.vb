@@ -639,7 +639,8 @@ Module modLPInspect
         Dim ConStr As String = ""
         If UCase(dbIp) <> "LOCALHOST" And IsNumeric(Replace(dbIp, ".", "")) = False Then
 
-            Setup.dbIP = ComputerIPSeek(dbIp)
+            Dim resolvedIp As String = ComputerIPSeek(dbIp)
+            If resolvedIp <> "" Then dbIp = resolvedIp
         End If
 
         ConStr = "SERVER=" & dbIp & ";"
@@ -774,7 +775,7 @@ Module modLPInspect
                     End If
             End Select
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1068,7 +1069,7 @@ Module modLPInspect
         Try
             My_EXECUTE(LocalDbConnection, sql, DBNm)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1268,7 +1269,7 @@ Module modLPInspect
         Try
             My_EXECUTE(LocalDbConnection, sql, DBNm)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1365,7 +1366,7 @@ Module modLPInspect
                 Try
                     My_EXECUTE(LocalDbConnection, sql, DBNm)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
 
         End Select
@@ -1407,7 +1408,7 @@ Module modLPInspect
                 Try
                     My_EXECUTE(LocalDbConnection, sql, DBNm)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
         End Select
 
@@ -1445,7 +1446,7 @@ Module modLPInspect
         Try
             My_EXECUTE(LocalDbConnection, sql, DBNm)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
