@@ -57,6 +57,22 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub TheIndicatorsCountAnE10DiabeticAndALowerD9ThanLastMonthAsImproved()
+        Using form As frmLPMain3 = SentForm()
+            Query("UPDATE LPISK2 SET lk_skcode = 'E10' WHERE lk_chart = '10000005' AND lk_skcode = 'E149'")
+            Changed()
+            Assert.Equal(1, CallPrivate(form, "Patient_Group2", "10000005", "20251110"))
+            Dim now As DataTable = Query("SELECT * FROM LPILIST WHERE ll_chart = '10000001' AND ll_symd = '20251110'")
+            Dim before As DataTable = Query("SELECT * FROM LPILIST WHERE ll_chart = '10000001' AND ll_symd = '20251010'")
+            now.Rows(0)("ll_d9") = 1
+            before.Rows(0)("ll_d9") = 3
+            ' Improved: group 1 where the patient's group (skok) is 1, else 3.
+            Assert.Equal(1, CallPrivate(form, "OutYakha_sk_Check", now.Rows(0), before, 1))
+            Assert.Equal(3, CallPrivate(form, "OutYakha_sk_Check", now.Rows(0), before, 2))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub APatientDischargedSinceTheLastSendLosesTheMonthsAnalysis()
         Using form As frmLPMain3 = SentForm()
             Assert.NotNull(Result("H", "02", "10000005", "20251110"))
@@ -92,6 +108,11 @@ Public Class AnalysisTests
             Assert.Equal("18", mmse.txtC6b1.Text)
             Assert.Equal(New Date(2025, 11, 5), mmse.dtpC6b2.Value.Date)
             Assert.True(mmse.optC10.Checked)
+        End Using
+        ' A coma patient's feeding: the coma, nutrition and special care sections stacked in full.
+        Using feeding As frmDetail = Detail("B", "03", "10000006", "20251110")
+            Assert.Equal(feeding.GroupPanelB1.Height + feeding.GroupPanelH3.Height + feeding.GroupPanelK.Height + 90, feeding.Height)
+            Assert.Equal(DockStyle.Top, feeding.GroupPanelK.Dock)
         End Using
         Using ventilator As frmDetail = Detail("K", "01", "10000005", "20251110")
             Assert.True(ventilator.chkK1j.Checked)

@@ -58,10 +58,17 @@ Public Class ResultTests
     <Fact>
     Public Sub TheFormsListGroupsEveryRuleAndARowClickShowsItsCommentAndInfo()
         Using form As frmLPMain3 = November()
+            ' A second patient under rule C 08: both go under one title, numbered 1 and 2.
+            Query("CREATE TEMPORARY TABLE c08 SELECT * FROM LPIRESULT WHERE lr_index = 'C' AND lr_index2 = '08'; " &
+                  "UPDATE c08 SET lr_chart = '10000001'; INSERT INTO LPIRESULT SELECT * FROM c08")
+            Changed()
             form.btnSubList.PerformClick()
             Dim sheet As FarPoint.Win.Spread.SheetView = form.sprList2.ActiveSheet
             Dim rows As List(Of Integer) = Enumerable.Range(0, sheet.RowCount).Where(Function(r) sheet.Cells(r, 3).Text = "10000004" AndAlso sheet.Cells(r, 1).Text = "E").ToList()
             Dim row As Integer = rows.Single()
+            Dim c08 As String = Query("SELECT lb_myung FROM LPBASE WHERE lb_index = 'C' AND lb_index2 = '08'").Rows(0)(0)
+            Dim c08Row As Integer = Enumerable.Range(0, sheet.RowCount).Single(Function(r) sheet.Cells(r, 0).Text = c08)
+            Assert.Equal({"1", "2"}, {sheet.Cells(c08Row + 2, 0).Text, sheet.Cells(c08Row + 3, 0).Text})
             Assert.Equal("조절할 수 있음", sheet.Cells(row, 6).Text)
             CallPrivate(form, "sprList2_CellClick", form.sprList2, New FarPoint.Win.Spread.CellClickEventArgs(row, 3))
             Dim rule As DataRow = Query("SELECT * FROM LPBASE WHERE lb_index = 'E' AND lb_index2 = '03'").Rows(0)
@@ -104,7 +111,10 @@ Public Class ResultTests
             form.mtiTong.PerformClick()
             Assert.Same(form.PageSliderPage4, form.psMain.SelectedPage)
             form.mtiResult.PerformClick()
+            form.mtiResult.PerformClick()
             Assert.Same(form.PageSliderPage3, form.psMain.SelectedPage)
+            ' A second click lists the months once.
+            Assert.Equal(12, form.SearchMonthBox.Items.Count)
             form.mtiList.PerformClick()
             Assert.Same(form.PageSliderPage2, form.psMain.SelectedPage)
             form.mtiSend.PerformClick()

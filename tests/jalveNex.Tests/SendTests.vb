@@ -28,6 +28,11 @@ Public Class SendTests
             Assert.Equal(list.Rows.Count, Query("SELECT * FROM LPIGOOD2").Rows.Count)
             Assert.NotEqual(0, Query("SELECT * FROM LPIRESULT").Rows.Count)
             Assert.False(form.bar.Visible)
+            ' A month without forms says so.
+            Using answers As Modal = Modal.Answer(DialogResult.OK)
+                Send(form, "12", "12")
+                Assert.Contains("해당월의 평가표가 존재하지 않습니다.", answers.Texts.Single())
+            End Using
         End Using
     End Sub
 End Class

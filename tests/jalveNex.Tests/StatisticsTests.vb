@@ -32,6 +32,17 @@ Public Class StatisticsTests
             Assert.Equal(0, form.sprGood.ActiveSheetIndex)
             CallPrivate(form, "btnGood_Click", form.btnGood, EventArgs.Empty)
             Assert.Equal("50%", form.sprGood.ActiveSheet.Cells(3, 12).Text)
+
+            ' A diabetic without a diabetes code, listed once however often the tab is clicked.
+            Query("UPDATE LPIGOOD2 SET lg_hba1c_den = 3 WHERE lg_chart = '10000005' AND lg_symd = '20251110'")
+            Changed()
+            form.sprGood.Sheets(0).ActiveRowIndex = 3
+            form.sprGood.Sheets(0).ActiveColumnIndex = 12
+            For click As Integer = 1 To 2
+                CallPrivate(form, "sprGoodSub_SheetTabClick", form.sprGoodSub, New FarPoint.Win.Spread.SheetTabClickEventArgs(2))
+            Next
+            Assert.Equal(1, form.sprGoodSub.Sheets(2).RowCount)
+            Assert.Equal("10000005", form.sprGoodSub.Sheets(2).Cells(0, 0).Text)
         End Using
     End Sub
 End Class
