@@ -279,52 +279,52 @@ Partial Public Class frmLPMain3
                         j13 = True
                         Select Case CInt(r("lr_index2"))
                             Case 1
-                                rtnTab = TabItemThirtyOne
+                                rtnTab = TabItem31
                             Case 2
-                                rtnTab = TabItemThirtyTwo
+                                rtnTab = TabItem32
                             Case 3
-                                rtnTab = TabItemThirtyThree
+                                rtnTab = TabItem33
                             Case 4
-                                rtnTab = TabItemThirtyFour
+                                rtnTab = TabItem34
                             Case 5
-                                rtnTab = TabItemThirtyFive
+                                rtnTab = TabItem35
                             Case 6
-                                rtnTab = TabItemThirtySix
+                                rtnTab = TabItem36
                             Case 7
-                                rtnTab = TabItemThirtySeven
+                                rtnTab = TabItem37
                             Case 8
-                                rtnTab = TabItemThirtyEight
+                                rtnTab = TabItem38
                             Case 9
-                                rtnTab = TabItemThirtyNine
+                                rtnTab = TabItem39
                             Case 10
-                                rtnTab = TabItemThirtyTen
+                                rtnTab = TabItem310
                             Case 11
-                                rtnTab = TabItemThirtyEleven
+                                rtnTab = TabItem311
                             Case 12
-                                rtnTab = TabItemThirtyTwelve
+                                rtnTab = TabItem312
                             Case 13
-                                rtnTab = TabItemThirtyThirteen
+                                rtnTab = TabItem313
                             Case 14
-                                rtnTab = TabItemThirtyFourteen
+                                rtnTab = TabItem314
                             Case 15
-                                rtnTab = TabItemThirtyFifteen
+                                rtnTab = TabItem315
                             Case 16
-                                rtnTab = TabItemThirtySixteen
+                                rtnTab = TabItem316
                             Case 17
-                                rtnTab = TabItemThirtySeventeen
+                                rtnTab = TabItem317
                             Case 18
-                                rtnTab = TabItemThirtyEighteen
+                                rtnTab = TabItem318
                         End Select
                     Case "4"
                         ' Category 4 sets j12. It also brings up stiJung and stabJung below.
                         j12 = True
                         Select Case CInt(r("lr_index2"))
                             Case 1
-                                rtnTab = TabItemFortyOne
+                                rtnTab = TabItem41
                             Case 2
-                                rtnTab = TabItemFortyTwo
+                                rtnTab = TabItem42
                             Case 3
-                                rtnTab = TabItemFortyThree
+                                rtnTab = TabItem43
                             Case 4
                                 rtnTab = TabItem44
                             Case 5

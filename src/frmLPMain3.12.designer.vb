@@ -27,48 +27,48 @@ Partial Class frmLPMain3
     Friend WithEvents SuperTabControlPanel7 As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents sTabGo As DevComponents.DotNetBar.SuperTabControl
     Friend WithEvents SuperTabControlPanel4 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyOne As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem31 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel17 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtySeven As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem37 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel22 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyTwelve As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem312 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel24 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyThirteen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem313 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel15 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyFive As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem35 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel13 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyFour As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem34 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel12 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyThree As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem33 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel10 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyTwo As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem32 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel21 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyEleven As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem311 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel20 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyTen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem310 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel19 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyNine As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem39 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel18 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyEight As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem38 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel16 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtySix As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem36 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel30 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyEighteen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem318 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel28 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtySeventeen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem317 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel27 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtySixteen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem316 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel26 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyFifteen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem315 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel25 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemThirtyFourteen As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem314 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents GoTabItem As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel8 As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents stabJung As DevComponents.DotNetBar.SuperTabControl
     Friend WithEvents SuperTabControlPanel38 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemFortyOne As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem41 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel53 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemFortyThree As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem43 As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel39 As DevComponents.DotNetBar.SuperTabControlPanel
-    Friend WithEvents TabItemFortyTwo As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents TabItem42 As DevComponents.DotNetBar.SuperTabItem
 End Class

@@ -282,7 +282,7 @@ Partial Class frmLPMain3
         Me.sTabGo.TabFont = New System.Drawing.Font("돋움", 8.25!)
         Me.sTabGo.TabIndex = 0
         Me.sTabGo.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.MultiLine
-        Me.sTabGo.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.TabItemThirtyOne, Me.TabItemThirtyTwo, Me.TabItemThirtyThree, Me.TabItemThirtyFour, Me.TabItemThirtyFive, Me.TabItemThirtySix, Me.TabItemThirtySeven, Me.TabItemThirtyEight, Me.TabItemThirtyNine, Me.TabItemThirtyTen, Me.TabItemThirtyEleven, Me.TabItemThirtyTwelve, Me.TabItemThirtyThirteen, Me.TabItemThirtyFourteen, Me.TabItemThirtyFifteen, Me.TabItemThirtySixteen, Me.TabItemThirtySeventeen, Me.TabItemThirtyEighteen})
+        Me.sTabGo.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.TabItem31, Me.TabItem32, Me.TabItem33, Me.TabItem34, Me.TabItem35, Me.TabItem36, Me.TabItem37, Me.TabItem38, Me.TabItem39, Me.TabItem310, Me.TabItem311, Me.TabItem312, Me.TabItem313, Me.TabItem314, Me.TabItem315, Me.TabItem316, Me.TabItem317, Me.TabItem318})
         Me.sTabGo.Text = "편마비"
         '
         'SuperTabControlPanel4
@@ -292,15 +292,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel4.Name = "SuperTabControlPanel4"
         Me.SuperTabControlPanel4.Size = New System.Drawing.Size(876, 18)
         Me.SuperTabControlPanel4.TabIndex = 1
-        Me.SuperTabControlPanel4.TabItem = Me.TabItemThirtyOne
+        Me.SuperTabControlPanel4.TabItem = Me.TabItem31
         '
-        'TabItemThirtyOne
+        'TabItem31
         '
-        Me.TabItemThirtyOne.AttachedControl = Me.SuperTabControlPanel4
-        Me.TabItemThirtyOne.GlobalItem = False
-        Me.TabItemThirtyOne.Name = "sti31"
-        Me.TabItemThirtyOne.Text = "뇌성마비"
-        Me.TabItemThirtyOne.Visible = False
+        Me.TabItem31.AttachedControl = Me.SuperTabControlPanel4
+        Me.TabItem31.GlobalItem = False
+        Me.TabItem31.Name = "sti31"
+        Me.TabItem31.Text = "뇌성마비"
+        Me.TabItem31.Visible = False
         '
         'SuperTabControlPanel17
         '
@@ -309,15 +309,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel17.Name = "SuperTabControlPanel17"
         Me.SuperTabControlPanel17.Size = New System.Drawing.Size(862, 1)
         Me.SuperTabControlPanel17.TabIndex = 0
-        Me.SuperTabControlPanel17.TabItem = Me.TabItemThirtySeven
+        Me.SuperTabControlPanel17.TabItem = Me.TabItem37
         '
-        'TabItemThirtySeven
+        'TabItem37
         '
-        Me.TabItemThirtySeven.AttachedControl = Me.SuperTabControlPanel17
-        Me.TabItemThirtySeven.GlobalItem = False
-        Me.TabItemThirtySeven.Name = "sti37"
-        Me.TabItemThirtySeven.Text = "희귀질환3"
-        Me.TabItemThirtySeven.Visible = False
+        Me.TabItem37.AttachedControl = Me.SuperTabControlPanel17
+        Me.TabItem37.GlobalItem = False
+        Me.TabItem37.Name = "sti37"
+        Me.TabItem37.Text = "희귀질환3"
+        Me.TabItem37.Visible = False
         '
         'SuperTabControlPanel22
         '
@@ -326,15 +326,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel22.Name = "SuperTabControlPanel22"
         Me.SuperTabControlPanel22.Size = New System.Drawing.Size(862, 1)
         Me.SuperTabControlPanel22.TabIndex = 0
-        Me.SuperTabControlPanel22.TabItem = Me.TabItemThirtyTwelve
+        Me.SuperTabControlPanel22.TabItem = Me.TabItem312
         '
-        'TabItemThirtyTwelve
+        'TabItem312
         '
-        Me.TabItemThirtyTwelve.AttachedControl = Me.SuperTabControlPanel22
-        Me.TabItemThirtyTwelve.GlobalItem = False
-        Me.TabItemThirtyTwelve.Name = "sti312"
-        Me.TabItemThirtyTwelve.Text = "희귀질환8"
-        Me.TabItemThirtyTwelve.Visible = False
+        Me.TabItem312.AttachedControl = Me.SuperTabControlPanel22
+        Me.TabItem312.GlobalItem = False
+        Me.TabItem312.Name = "sti312"
+        Me.TabItem312.Text = "희귀질환8"
+        Me.TabItem312.Visible = False
         '
         'SuperTabControlPanel24
         '
@@ -343,15 +343,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel24.Name = "SuperTabControlPanel24"
         Me.SuperTabControlPanel24.Size = New System.Drawing.Size(862, 1)
         Me.SuperTabControlPanel24.TabIndex = 0
-        Me.SuperTabControlPanel24.TabItem = Me.TabItemThirtyThirteen
+        Me.SuperTabControlPanel24.TabItem = Me.TabItem313
         '
-        'TabItemThirtyThirteen
+        'TabItem313
         '
-        Me.TabItemThirtyThirteen.AttachedControl = Me.SuperTabControlPanel24
-        Me.TabItemThirtyThirteen.GlobalItem = False
-        Me.TabItemThirtyThirteen.Name = "sti313"
-        Me.TabItemThirtyThirteen.Text = "희귀질환9"
-        Me.TabItemThirtyThirteen.Visible = False
+        Me.TabItem313.AttachedControl = Me.SuperTabControlPanel24
+        Me.TabItem313.GlobalItem = False
+        Me.TabItem313.Name = "sti313"
+        Me.TabItem313.Text = "희귀질환9"
+        Me.TabItem313.Visible = False
         '
         'SuperTabControlPanel15
         '
@@ -360,15 +360,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel15.Name = "SuperTabControlPanel15"
         Me.SuperTabControlPanel15.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel15.TabIndex = 0
-        Me.SuperTabControlPanel15.TabItem = Me.TabItemThirtyFive
+        Me.SuperTabControlPanel15.TabItem = Me.TabItem35
         '
-        'TabItemThirtyFive
+        'TabItem35
         '
-        Me.TabItemThirtyFive.AttachedControl = Me.SuperTabControlPanel15
-        Me.TabItemThirtyFive.GlobalItem = False
-        Me.TabItemThirtyFive.Name = "sti35"
-        Me.TabItemThirtyFive.Text = "희귀질환1"
-        Me.TabItemThirtyFive.Visible = False
+        Me.TabItem35.AttachedControl = Me.SuperTabControlPanel15
+        Me.TabItem35.GlobalItem = False
+        Me.TabItem35.Name = "sti35"
+        Me.TabItem35.Text = "희귀질환1"
+        Me.TabItem35.Visible = False
         '
         'SuperTabControlPanel13
         '
@@ -377,15 +377,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel13.Name = "SuperTabControlPanel13"
         Me.SuperTabControlPanel13.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel13.TabIndex = 0
-        Me.SuperTabControlPanel13.TabItem = Me.TabItemThirtyFour
+        Me.SuperTabControlPanel13.TabItem = Me.TabItem34
         '
-        'TabItemThirtyFour
+        'TabItem34
         '
-        Me.TabItemThirtyFour.AttachedControl = Me.SuperTabControlPanel13
-        Me.TabItemThirtyFour.GlobalItem = False
-        Me.TabItemThirtyFour.Name = "sti34"
-        Me.TabItemThirtyFour.Text = "파킨슨"
-        Me.TabItemThirtyFour.Visible = False
+        Me.TabItem34.AttachedControl = Me.SuperTabControlPanel13
+        Me.TabItem34.GlobalItem = False
+        Me.TabItem34.Name = "sti34"
+        Me.TabItem34.Text = "파킨슨"
+        Me.TabItem34.Visible = False
         '
         'SuperTabControlPanel12
         '
@@ -394,15 +394,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel12.Name = "SuperTabControlPanel12"
         Me.SuperTabControlPanel12.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel12.TabIndex = 0
-        Me.SuperTabControlPanel12.TabItem = Me.TabItemThirtyThree
+        Me.SuperTabControlPanel12.TabItem = Me.TabItem33
         '
-        'TabItemThirtyThree
+        'TabItem33
         '
-        Me.TabItemThirtyThree.AttachedControl = Me.SuperTabControlPanel12
-        Me.TabItemThirtyThree.GlobalItem = False
-        Me.TabItemThirtyThree.Name = "sti33"
-        Me.TabItemThirtyThree.Text = "편마비"
-        Me.TabItemThirtyThree.Visible = False
+        Me.TabItem33.AttachedControl = Me.SuperTabControlPanel12
+        Me.TabItem33.GlobalItem = False
+        Me.TabItem33.Name = "sti33"
+        Me.TabItem33.Text = "편마비"
+        Me.TabItem33.Visible = False
         '
         'SuperTabControlPanel10
         '
@@ -411,15 +411,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel10.Name = "SuperTabControlPanel10"
         Me.SuperTabControlPanel10.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel10.TabIndex = 0
-        Me.SuperTabControlPanel10.TabItem = Me.TabItemThirtyTwo
+        Me.SuperTabControlPanel10.TabItem = Me.TabItem32
         '
-        'TabItemThirtyTwo
+        'TabItem32
         '
-        Me.TabItemThirtyTwo.AttachedControl = Me.SuperTabControlPanel10
-        Me.TabItemThirtyTwo.GlobalItem = False
-        Me.TabItemThirtyTwo.Name = "sti32"
-        Me.TabItemThirtyTwo.Text = "척수손상"
-        Me.TabItemThirtyTwo.Visible = False
+        Me.TabItem32.AttachedControl = Me.SuperTabControlPanel10
+        Me.TabItem32.GlobalItem = False
+        Me.TabItem32.Name = "sti32"
+        Me.TabItem32.Text = "척수손상"
+        Me.TabItem32.Visible = False
         '
         'SuperTabControlPanel21
         '
@@ -428,15 +428,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel21.Name = "SuperTabControlPanel21"
         Me.SuperTabControlPanel21.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel21.TabIndex = 0
-        Me.SuperTabControlPanel21.TabItem = Me.TabItemThirtyEleven
+        Me.SuperTabControlPanel21.TabItem = Me.TabItem311
         '
-        'TabItemThirtyEleven
+        'TabItem311
         '
-        Me.TabItemThirtyEleven.AttachedControl = Me.SuperTabControlPanel21
-        Me.TabItemThirtyEleven.GlobalItem = False
-        Me.TabItemThirtyEleven.Name = "sti311"
-        Me.TabItemThirtyEleven.Text = "희귀질환7"
-        Me.TabItemThirtyEleven.Visible = False
+        Me.TabItem311.AttachedControl = Me.SuperTabControlPanel21
+        Me.TabItem311.GlobalItem = False
+        Me.TabItem311.Name = "sti311"
+        Me.TabItem311.Text = "희귀질환7"
+        Me.TabItem311.Visible = False
         '
         'SuperTabControlPanel20
         '
@@ -445,15 +445,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel20.Name = "SuperTabControlPanel20"
         Me.SuperTabControlPanel20.Size = New System.Drawing.Size(828, 147)
         Me.SuperTabControlPanel20.TabIndex = 0
-        Me.SuperTabControlPanel20.TabItem = Me.TabItemThirtyTen
+        Me.SuperTabControlPanel20.TabItem = Me.TabItem310
         '
-        'TabItemThirtyTen
+        'TabItem310
         '
-        Me.TabItemThirtyTen.AttachedControl = Me.SuperTabControlPanel20
-        Me.TabItemThirtyTen.GlobalItem = False
-        Me.TabItemThirtyTen.Name = "sti310"
-        Me.TabItemThirtyTen.Text = "희귀질환6"
-        Me.TabItemThirtyTen.Visible = False
+        Me.TabItem310.AttachedControl = Me.SuperTabControlPanel20
+        Me.TabItem310.GlobalItem = False
+        Me.TabItem310.Name = "sti310"
+        Me.TabItem310.Text = "희귀질환6"
+        Me.TabItem310.Visible = False
         '
         'SuperTabControlPanel19
         '
@@ -462,15 +462,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel19.Name = "SuperTabControlPanel19"
         Me.SuperTabControlPanel19.Size = New System.Drawing.Size(828, 147)
         Me.SuperTabControlPanel19.TabIndex = 0
-        Me.SuperTabControlPanel19.TabItem = Me.TabItemThirtyNine
+        Me.SuperTabControlPanel19.TabItem = Me.TabItem39
         '
-        'TabItemThirtyNine
+        'TabItem39
         '
-        Me.TabItemThirtyNine.AttachedControl = Me.SuperTabControlPanel19
-        Me.TabItemThirtyNine.GlobalItem = False
-        Me.TabItemThirtyNine.Name = "sti39"
-        Me.TabItemThirtyNine.Text = "희귀질환5"
-        Me.TabItemThirtyNine.Visible = False
+        Me.TabItem39.AttachedControl = Me.SuperTabControlPanel19
+        Me.TabItem39.GlobalItem = False
+        Me.TabItem39.Name = "sti39"
+        Me.TabItem39.Text = "희귀질환5"
+        Me.TabItem39.Visible = False
         '
         'SuperTabControlPanel18
         '
@@ -479,15 +479,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel18.Name = "SuperTabControlPanel18"
         Me.SuperTabControlPanel18.Size = New System.Drawing.Size(828, 147)
         Me.SuperTabControlPanel18.TabIndex = 0
-        Me.SuperTabControlPanel18.TabItem = Me.TabItemThirtyEight
+        Me.SuperTabControlPanel18.TabItem = Me.TabItem38
         '
-        'TabItemThirtyEight
+        'TabItem38
         '
-        Me.TabItemThirtyEight.AttachedControl = Me.SuperTabControlPanel18
-        Me.TabItemThirtyEight.GlobalItem = False
-        Me.TabItemThirtyEight.Name = "sti38"
-        Me.TabItemThirtyEight.Text = "희귀질환4"
-        Me.TabItemThirtyEight.Visible = False
+        Me.TabItem38.AttachedControl = Me.SuperTabControlPanel18
+        Me.TabItem38.GlobalItem = False
+        Me.TabItem38.Name = "sti38"
+        Me.TabItem38.Text = "희귀질환4"
+        Me.TabItem38.Visible = False
         '
         'SuperTabControlPanel16
         '
@@ -496,15 +496,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel16.Name = "SuperTabControlPanel16"
         Me.SuperTabControlPanel16.Size = New System.Drawing.Size(828, 147)
         Me.SuperTabControlPanel16.TabIndex = 0
-        Me.SuperTabControlPanel16.TabItem = Me.TabItemThirtySix
+        Me.SuperTabControlPanel16.TabItem = Me.TabItem36
         '
-        'TabItemThirtySix
+        'TabItem36
         '
-        Me.TabItemThirtySix.AttachedControl = Me.SuperTabControlPanel16
-        Me.TabItemThirtySix.GlobalItem = False
-        Me.TabItemThirtySix.Name = "sti36"
-        Me.TabItemThirtySix.Text = "희귀질환2"
-        Me.TabItemThirtySix.Visible = False
+        Me.TabItem36.AttachedControl = Me.SuperTabControlPanel16
+        Me.TabItem36.GlobalItem = False
+        Me.TabItem36.Name = "sti36"
+        Me.TabItem36.Text = "희귀질환2"
+        Me.TabItem36.Visible = False
         '
         'SuperTabControlPanel30
         '
@@ -513,15 +513,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel30.Name = "SuperTabControlPanel30"
         Me.SuperTabControlPanel30.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel30.TabIndex = 0
-        Me.SuperTabControlPanel30.TabItem = Me.TabItemThirtyEighteen
+        Me.SuperTabControlPanel30.TabItem = Me.TabItem318
         '
-        'TabItemThirtyEighteen
+        'TabItem318
         '
-        Me.TabItemThirtyEighteen.AttachedControl = Me.SuperTabControlPanel30
-        Me.TabItemThirtyEighteen.GlobalItem = False
-        Me.TabItemThirtyEighteen.Name = "sti318"
-        Me.TabItemThirtyEighteen.Text = "정맥/경관 환자"
-        Me.TabItemThirtyEighteen.Visible = False
+        Me.TabItem318.AttachedControl = Me.SuperTabControlPanel30
+        Me.TabItem318.GlobalItem = False
+        Me.TabItem318.Name = "sti318"
+        Me.TabItem318.Text = "정맥/경관 환자"
+        Me.TabItem318.Visible = False
         '
         'SuperTabControlPanel28
         '
@@ -530,15 +530,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel28.Name = "SuperTabControlPanel28"
         Me.SuperTabControlPanel28.Size = New System.Drawing.Size(828, 122)
         Me.SuperTabControlPanel28.TabIndex = 0
-        Me.SuperTabControlPanel28.TabItem = Me.TabItemThirtySeventeen
+        Me.SuperTabControlPanel28.TabItem = Me.TabItem317
         '
-        'TabItemThirtySeventeen
+        'TabItem317
         '
-        Me.TabItemThirtySeventeen.AttachedControl = Me.SuperTabControlPanel28
-        Me.TabItemThirtySeventeen.GlobalItem = False
-        Me.TabItemThirtySeventeen.Name = "sti317"
-        Me.TabItemThirtySeventeen.Text = "당뇨환자 드레싱"
-        Me.TabItemThirtySeventeen.Visible = False
+        Me.TabItem317.AttachedControl = Me.SuperTabControlPanel28
+        Me.TabItem317.GlobalItem = False
+        Me.TabItem317.Name = "sti317"
+        Me.TabItem317.Text = "당뇨환자 드레싱"
+        Me.TabItem317.Visible = False
         '
         'SuperTabControlPanel27
         '
@@ -547,15 +547,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel27.Name = "SuperTabControlPanel27"
         Me.SuperTabControlPanel27.Size = New System.Drawing.Size(828, 122)
         Me.SuperTabControlPanel27.TabIndex = 0
-        Me.SuperTabControlPanel27.TabItem = Me.TabItemThirtySixteen
+        Me.SuperTabControlPanel27.TabItem = Me.TabItem316
         '
-        'TabItemThirtySixteen
+        'TabItem316
         '
-        Me.TabItemThirtySixteen.AttachedControl = Me.SuperTabControlPanel27
-        Me.TabItemThirtySixteen.GlobalItem = False
-        Me.TabItemThirtySixteen.Name = "sti316"
-        Me.TabItemThirtySixteen.Text = "피부궤양"
-        Me.TabItemThirtySixteen.Visible = False
+        Me.TabItem316.AttachedControl = Me.SuperTabControlPanel27
+        Me.TabItem316.GlobalItem = False
+        Me.TabItem316.Name = "sti316"
+        Me.TabItem316.Text = "피부궤양"
+        Me.TabItem316.Visible = False
         '
         'SuperTabControlPanel26
         '
@@ -564,15 +564,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel26.Name = "SuperTabControlPanel26"
         Me.SuperTabControlPanel26.Size = New System.Drawing.Size(828, 122)
         Me.SuperTabControlPanel26.TabIndex = 0
-        Me.SuperTabControlPanel26.TabItem = Me.TabItemThirtyFifteen
+        Me.SuperTabControlPanel26.TabItem = Me.TabItem315
         '
-        'TabItemThirtyFifteen
+        'TabItem315
         '
-        Me.TabItemThirtyFifteen.AttachedControl = Me.SuperTabControlPanel26
-        Me.TabItemThirtyFifteen.GlobalItem = False
-        Me.TabItemThirtyFifteen.Name = "sti315"
-        Me.TabItemThirtyFifteen.Text = "다발경화증"
-        Me.TabItemThirtyFifteen.Visible = False
+        Me.TabItem315.AttachedControl = Me.SuperTabControlPanel26
+        Me.TabItem315.GlobalItem = False
+        Me.TabItem315.Name = "sti315"
+        Me.TabItem315.Text = "다발경화증"
+        Me.TabItem315.Visible = False
         '
         'SuperTabControlPanel25
         '
@@ -581,15 +581,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel25.Name = "SuperTabControlPanel25"
         Me.SuperTabControlPanel25.Size = New System.Drawing.Size(828, 122)
         Me.SuperTabControlPanel25.TabIndex = 0
-        Me.SuperTabControlPanel25.TabItem = Me.TabItemThirtyFourteen
+        Me.SuperTabControlPanel25.TabItem = Me.TabItem314
         '
-        'TabItemThirtyFourteen
+        'TabItem314
         '
-        Me.TabItemThirtyFourteen.AttachedControl = Me.SuperTabControlPanel25
-        Me.TabItemThirtyFourteen.GlobalItem = False
-        Me.TabItemThirtyFourteen.Name = "sti314"
-        Me.TabItemThirtyFourteen.Text = "사지마비"
-        Me.TabItemThirtyFourteen.Visible = False
+        Me.TabItem314.AttachedControl = Me.SuperTabControlPanel25
+        Me.TabItem314.GlobalItem = False
+        Me.TabItem314.Name = "sti314"
+        Me.TabItem314.Text = "사지마비"
+        Me.TabItem314.Visible = False
         '
         'GoTabItem
         '
@@ -643,7 +643,7 @@ Partial Class frmLPMain3
         Me.stabJung.TabFont = New System.Drawing.Font("돋움", 8.25!)
         Me.stabJung.TabIndex = 1
         Me.stabJung.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.MultiLine
-        Me.stabJung.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.TabItemFortyOne, Me.TabItemFortyTwo, Me.TabItemFortyThree, Me.TabItem44, Me.TabItem45, Me.TabItem46, Me.TabItem47, Me.TabItem48, Me.TabItem49, Me.TabItem410, Me.TabItem411, Me.TabItem412, Me.TabItem413, Me.TabItem414, Me.TabItem415, Me.TabItem416})
+        Me.stabJung.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.TabItem41, Me.TabItem42, Me.TabItem43, Me.TabItem44, Me.TabItem45, Me.TabItem46, Me.TabItem47, Me.TabItem48, Me.TabItem49, Me.TabItem410, Me.TabItem411, Me.TabItem412, Me.TabItem413, Me.TabItem414, Me.TabItem415, Me.TabItem416})
         Me.stabJung.Text = "편마비"
         '
         'SuperTabControlPanel38
@@ -653,15 +653,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel38.Name = "SuperTabControlPanel38"
         Me.SuperTabControlPanel38.Size = New System.Drawing.Size(889, 45)
         Me.SuperTabControlPanel38.TabIndex = 0
-        Me.SuperTabControlPanel38.TabItem = Me.TabItemFortyOne
+        Me.SuperTabControlPanel38.TabItem = Me.TabItem41
         '
-        'TabItemFortyOne
+        'TabItem41
         '
-        Me.TabItemFortyOne.AttachedControl = Me.SuperTabControlPanel38
-        Me.TabItemFortyOne.GlobalItem = False
-        Me.TabItemFortyOne.Name = "sti41"
-        Me.TabItemFortyOne.Text = "당뇨환자"
-        Me.TabItemFortyOne.Visible = False
+        Me.TabItem41.AttachedControl = Me.SuperTabControlPanel38
+        Me.TabItem41.GlobalItem = False
+        Me.TabItem41.Name = "sti41"
+        Me.TabItem41.Text = "당뇨환자"
+        Me.TabItem41.Visible = False
         '
         'SuperTabControlPanel53
         '
@@ -670,15 +670,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel53.Name = "SuperTabControlPanel53"
         Me.SuperTabControlPanel53.Size = New System.Drawing.Size(861, 1)
         Me.SuperTabControlPanel53.TabIndex = 0
-        Me.SuperTabControlPanel53.TabItem = Me.TabItemFortyThree
+        Me.SuperTabControlPanel53.TabItem = Me.TabItem43
         '
-        'TabItemFortyThree
+        'TabItem43
         '
-        Me.TabItemFortyThree.AttachedControl = Me.SuperTabControlPanel53
-        Me.TabItemFortyThree.GlobalItem = False
-        Me.TabItemFortyThree.Name = "sti43"
-        Me.TabItemFortyThree.Text = "척수손상"
-        Me.TabItemFortyThree.Visible = False
+        Me.TabItem43.AttachedControl = Me.SuperTabControlPanel53
+        Me.TabItem43.GlobalItem = False
+        Me.TabItem43.Name = "sti43"
+        Me.TabItem43.Text = "척수손상"
+        Me.TabItem43.Visible = False
         '
         'SuperTabControlPanel39
         '
@@ -687,15 +687,15 @@ Partial Class frmLPMain3
         Me.SuperTabControlPanel39.Name = "SuperTabControlPanel39"
         Me.SuperTabControlPanel39.Size = New System.Drawing.Size(828, 122)
         Me.SuperTabControlPanel39.TabIndex = 1
-        Me.SuperTabControlPanel39.TabItem = Me.TabItemFortyTwo
+        Me.SuperTabControlPanel39.TabItem = Me.TabItem42
         '
-        'TabItemFortyTwo
+        'TabItem42
         '
-        Me.TabItemFortyTwo.AttachedControl = Me.SuperTabControlPanel39
-        Me.TabItemFortyTwo.GlobalItem = False
-        Me.TabItemFortyTwo.Name = "sti42"
-        Me.TabItemFortyTwo.Text = "뇌성마비"
-        Me.TabItemFortyTwo.Visible = False
+        Me.TabItem42.AttachedControl = Me.SuperTabControlPanel39
+        Me.TabItem42.GlobalItem = False
+        Me.TabItem42.Name = "sti42"
+        Me.TabItem42.Text = "뇌성마비"
+        Me.TabItem42.Visible = False
         '
         'SuperTabControlPanel47
         '
