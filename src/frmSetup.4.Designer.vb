@@ -1,4 +1,0 @@
-Partial Class frmSetup
-    Inherits DevComponents.DotNetBar.Metro.MetroAppForm
-
-End Class
