@@ -431,9 +431,9 @@ Partial Public Class frmLPMain3
 
             dt = My_SELECT(LocalDbConnection, SQL, Setup.OcsDatabaseName)
 
+            sprGoodSub.Sheets(2).RowCount = 0
             If dt.Rows.Count > 0 Then
 
-                sprGoodSub.Sheets(2).RowCount = 0
                 For Each dr As DataRow In dt.Rows
                     With sprGoodSub.Sheets(2)
                         .RowCount += 1
@@ -442,9 +442,6 @@ Partial Public Class frmLPMain3
                     End With
                     ii = ii + 1
                 Next
-
-            Else
-                sprGoodSub.Sheets(2).RowCount = 0
 
             End If
 
