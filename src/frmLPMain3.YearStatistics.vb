@@ -182,7 +182,7 @@ Partial Public Class frmLPMain3
         Select Case Row
             Case 0
                 SQL = SQL & " AND lg_mmse_den = 1 "
-                If Strings.Left(Ymd, 4) = "2109" Or chk2019.CheckState = CheckState.Checked Then
+                If Strings.Left(Ymd, 4) = "2019" Or chk2019.CheckState = CheckState.Checked Then
                     SQL = SQL & " AND lg_mmse <> '' "
                 End If
 
@@ -686,7 +686,7 @@ Partial Public Class frmLPMain3
         Select Case Row
             Case 0
                 If dR.Item("lg_mmse_num") = 1 Then
-                    If YY = "2109" Or chk2019.CheckState = CheckState.Checked Then
+                    If YY = "2019" Or chk2019.CheckState = CheckState.Checked Then
                         ' Concatenating "" turns a DBNull value into an empty string before Trim.
                         If Trim(dR.Item("lg_mmse") & "") <> "" Then
                             Fcolor = "B"

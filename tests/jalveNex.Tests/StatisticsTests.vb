@@ -43,6 +43,16 @@ Public Class StatisticsTests
             Next
             Assert.Equal(1, form.sprGoodSub.Sheets(2).RowCount)
             Assert.Equal("10000005", form.sprGoodSub.Sheets(2).Cells(0, 0).Text)
+
+            ' 2019 unticked, on the 2019 sheet's tab: an MMSE without its test date is not met.
+            Query("INSERT INTO LPIGOOD2 (lg_chart, lg_ibymd, lg_symd, lg_wymd, lg_mmse, lg_mmse_num, lg_mmse_den) " &
+                  "VALUES ('10000001', '20190101', '20191110', '20191110', '', 1, 1), ('10000004', '20190101', '20191110', '20191110', '20191108', 1, 1)")
+            form.cmbYear.Text = "2019"
+            form.chk2019.Checked = False
+            form.sprGood.ActiveSheetIndex = 1
+            CallPrivate(form, "sprGood_CellDoubleClick", form.sprGood, New FarPoint.Win.Spread.CellClickEventArgs(0, 12))
+            Assert.Equal("2", form.lblDen.Text)
+            Assert.Equal("1", form.lblNum.Text)
         End Using
     End Sub
 End Class
