@@ -28,9 +28,9 @@ Partial Public Class frmLPMain3
         cmbJogun.Items.Add("02 2019년 2주기 기준")
 
 
-        ' When the current year is 2019, the criteria are fixed at index 1 and the user cannot
+        ' From the current year 2019 on, the criteria are fixed at index 1 and the user cannot
         ' change them.
-        If sToYY = "2019" Then
+        If sToYY >= "2019" Then
             cmbJogun.SelectedIndex = 1
             cmbJogun.Enabled = False
         Else
@@ -85,7 +85,7 @@ Partial Public Class frmLPMain3
         Else
             ' In argument mode, the criteria follow the year in the first four characters of
             ' _ocsSymd, not the current year.
-            If Microsoft.VisualBasic.Left(_ocsSymd, 4) = "2019" Then
+            If Microsoft.VisualBasic.Left(_ocsSymd, 4) >= "2019" Then
                 cmbJogun.SelectedIndex = 1
             Else
                 cmbJogun.SelectedIndex = 0

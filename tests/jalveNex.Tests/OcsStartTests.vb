@@ -25,6 +25,9 @@ Public Class OcsStartTests
             Using form As New frmLPMain3
                 form.Show()
                 Assert.Same(form.PageSliderPage3, form.psMain.SelectedPage)
+                ' A form from 2019 on takes the 2019 criteria, fixed from 2019 on.
+                Assert.Equal(1, form.cmbJogun.SelectedIndex)
+                Assert.False(form.cmbJogun.Enabled)
                 Dim sheet As FarPoint.Win.Spread.SheetView = form.sprList2.ActiveSheet
                 Dim charts As IEnumerable(Of String) = Enumerable.Range(0, sheet.RowCount).Where(Function(r) sheet.Cells(r, 1).Text <> "").Select(Function(r) sheet.Cells(r, 3).Text)
                 Assert.Equal({"10000004", "10000004"}, charts)

@@ -24,13 +24,13 @@ Friend Module Program
         Return form
     End Function
 
-    ' The send page's months of 2025 and its send button.
-    Friend Sub Send(form As frmLPMain3, fromMonth As String, toMonth As String)
+    ' The send page's months of 2025, its criteria and its send button.
+    Friend Sub Send(form As frmLPMain3, fromMonth As String, toMonth As String, Optional criteria As String = "02 2019년 2주기 기준")
         form.cmbYY1.Text = "2025"
         form.cmbMM1.Text = fromMonth
         form.cmbYY2.Text = "2025"
         form.cmbMM2.Text = toMonth
-        form.cmbJogun.Text = "01 2018년 7차 기준"
+        form.cmbJogun.Text = criteria
         CallPrivate(form, "cmdSend_Click", form.cmdSend, EventArgs.Empty)
     End Sub
 
