@@ -520,6 +520,20 @@ Partial Public Class frmLPMain3
             .OutDwExtNumerator = 0
             .OutDwExtDenominator = 0
 
+            .down5_n = 0
+            .down5_d = 0
+            .pain_n = 0
+            .pain_d = 0
+
+            .adl2019_Geaseon_n = 0
+            .adl2019_Geaseon_d = 0
+            .Adl2019UgNumerator = 0
+            .Adl2019UgDenominator = 0
+
+            .Ibilsu = 0
+            .Ibilsu_n = 0
+            .Ibilsu_d = 0
+
         End With
 
     End Sub
@@ -545,12 +559,12 @@ Partial Public Class frmLPMain3
                     If dR("ll_b1") = 1 Or dR("ll_k1_h") = 1 Then Return 9
                 End If
             End If
-            ' From 2019 (or when Jogun = 2) the score must be non-empty and pass the bounds test,
-            ' otherwise the result is 2. Earlier years return the score unchecked, and an empty
-            ' score gives plain 1.
+            ' From 2019 (or when Jogun = 2) the score (ll_c6_b1) must be 0 to 30 and the test date
+            ' (ll_c6_b2) non-empty, otherwise the result is 2. Earlier years return the date
+            ' unchecked, and an empty date gives plain 1.
             If dR("ll_c6_a") = "1" Then ' 2019
                 If Strings.Left(dR("ll_symd"), 4) >= "2019" Or Jogun = 2 Then
-                    If dR("ll_c6_b1") >= "0" And dR("ll_c6_b2") <= "30" And dR("ll_c6_b2") <> "" Then
+                    If dR("ll_c6_b1") >= "0" And dR("ll_c6_b1") <= "30" And dR("ll_c6_b2") <> "" Then
                         Return 1 & dR("ll_c6_b2")
                     Else
                         Return 2

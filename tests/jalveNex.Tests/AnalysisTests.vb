@@ -57,7 +57,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub TheIndicatorsCountAnE10DiabeticAndALowerD9ThanLastMonthAsImproved()
+    Public Sub TheIndicatorsCountAnE10DiabeticALowerD9ThanLastMonthAndAnMmseScoreUpTo30AndKeepNoCriteriaFromTheSendBefore()
         Using form As frmLPMain3 = SentForm()
             Query("UPDATE LPISK2 SET lk_skcode = 'E10' WHERE lk_chart = '10000005' AND lk_skcode = 'E149'")
             Changed()
@@ -69,6 +69,17 @@ Public Class AnalysisTests
             ' Improved: group 1 where the patient's group (skok) is 1, else 3.
             Assert.Equal(1, CallPrivate(form, "OutYakha_sk_Check", now.Rows(0), before, 1))
             Assert.Equal(3, CallPrivate(form, "OutYakha_sk_Check", now.Rows(0), before, 2))
+            ' MMSE from 2019 on: a score of 0 to 30 with a test date counts, with the date; a score over 30 does not.
+            Dim mmse As DataTable = Query("SELECT * FROM LPILIST WHERE ll_chart = '10000004' AND ll_symd = '20251110'")
+            mmse.Rows(0)("ll_c6_b1") = 9
+            Assert.Equal(120251108, CallPrivate(form, "MMSE_Nai_Check", mmse.Rows(0)))
+            mmse.Rows(0)("ll_c6_b1") = 35
+            Assert.Equal(2, CallPrivate(form, "MMSE_Nai_Check", mmse.Rows(0)))
+            ' A send with the 2018 criteria after one with the 2019 criteria leaves the 2019 indicators out.
+            Send(form, "11", "11")
+            Assert.NotEqual(0L, Query("SELECT COUNT(*) FROM LPIGOOD2 WHERE lg_symd LIKE '202511%' AND lg_Ibilsu_den = 1").Rows(0)(0))
+            Send(form, "11", "11", "01 2018년 7차 기준")
+            Assert.Equal(0L, Query("SELECT COUNT(*) FROM LPIGOOD2 WHERE lg_symd LIKE '202511%' AND lg_Ibilsu_den = 1").Rows(0)(0))
         End Using
     End Sub
 
