@@ -597,8 +597,8 @@ Module modLPInspect
         Try
             ConString = "SERVER=" & Setup.ServerIp & ";"
             ConString = ConString & "PORT=3108;"
-            ConString = ConString & "UID=root;"
-            ConString = ConString & "PWD=SERVER_PASSWORD_PLACEHOLDER;"
+            ConString = ConString & "UID=" & Setup.ServerUserId & ";"
+            ConString = ConString & "PWD=" & Setup.ServerPassword & ";"
             ConString = ConString & "DATABASE=certification;"
             ConString = ConString & "ALLOW USER VARIABLES=TRUE;"
             tmpCon.ConnectionString = ConString

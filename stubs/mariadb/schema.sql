@@ -21,7 +21,7 @@ CREATE DATABASE test DEFAULT CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
 -- ---------------------------------------------------------------------------------------------
 -- Users. csuser is the OCS login that Read_Setup names (local and OCS connections, both cs2002;
 -- the program also reads jinryo01 and creates tables). root from 127.0.0.1 is the common server's
--- login that ServerConnectMariaDB names (and setup rows 085/086 repeat). root@localhost stays the
+-- login that setup rows 085/086 name for ServerConnectMariaDB. root@localhost stays the
 -- socket login that start.sh uses to load these files.
 -- ---------------------------------------------------------------------------------------------
 DELETE FROM mysql.global_priv WHERE User = '';

@@ -11,7 +11,7 @@
 #   stop.sh            stops the server that this script started.
 #
 # Logins: csuser / the password that Read_Setup names (every database); root from 127.0.0.1 / the password
-# that ServerConnectMariaDB names. The script itself loads as root over the socket.
+# that setup rows 085/086 name for ServerConnectMariaDB. The script itself loads as root over the socket.
 set -euo pipefail
 
 HERE=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)

@@ -19,4 +19,18 @@ Public Class StartTests
     Public Sub AServerNamedByItsHostIsReachedByItsAddress()
         Assert.Equal("127.0.0.1", modLPInspect.ComputerIPSeek("localhost"))
     End Sub
+
+    <Fact>
+    Public Sub TheRulesServerIsReachedWithTheAccountThatTheOcsSetupNames()
+        Prepare()
+        Dim password As String = Setup.ServerPassword
+        Try
+            Setup.ServerPassword = "not the setup's password"
+            Dim args As Object() = {Nothing, "", "3306", ""}
+            CallShared(GetType(modLPInspect), "ServerConnectMariaDB", args)
+            Assert.Equal(ConnectionState.Closed, CType(args(0), MySql.Data.MySqlClient.MySqlConnection).State)
+        Finally
+            Setup.ServerPassword = password
+        End Try
+    End Sub
 End Class
